@@ -1,0 +1,52 @@
+Partial Class Mundo_2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButton11 As System.Windows.Forms.RadioButton
+    Friend WithEvents hsbStepX As System.Windows.Forms.HScrollBar
+    Friend WithEvents vsbStepY As System.Windows.Forms.VScrollBar
+    Friend WithEvents lblStepXY As System.Windows.Forms.Label
+    Friend WithEvents lblTiempo As System.Windows.Forms.Label
+    Friend WithEvents chkInfoCompleta As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton13 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton12 As System.Windows.Forms.RadioButton
+    Friend WithEvents chkCopiarCasta0 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCopiarCasta1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCopiarCasta2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents chkCopiarCastaPadres As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdChart As System.Windows.Forms.Button
+    Friend WithEvents chkPayOffDominant As System.Windows.Forms.CheckBox
+    Friend WithEvents lblGeneracion As System.Windows.Forms.Label
+    Friend WithEvents chkRandomize As System.Windows.Forms.CheckBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblRotulo5 As System.Windows.Forms.Label
+    Friend WithEvents DataGridView8 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblRotulo7 As System.Windows.Forms.Label
+    Friend WithEvents chkRacismo As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridView9 As System.Windows.Forms.DataGridView
+    Friend WithEvents chkMultiPor As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDivideJugadas As System.Windows.Forms.CheckBox
+    Friend WithEvents txtReplicExp As System.Windows.Forms.TextBox
+    Friend WithEvents lblMinimoVivir As System.Windows.Forms.Label
+    Friend WithEvents hsbMinimoVivir As System.Windows.Forms.HScrollBar
+    Friend WithEvents lblCadaX As System.Windows.Forms.Label
+    Friend WithEvents hsbCadaX As System.Windows.Forms.HScrollBar
+    Friend WithEvents lblMinimoReproducir As System.Windows.Forms.Label
+    Friend WithEvents hsbMinimoReproducir As System.Windows.Forms.HScrollBar
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblInfo As System.Windows.Forms.Label
+    Friend WithEvents chkRacismoR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRacismoG As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRacismoB As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMutacionLimitada As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents chkTrembling As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAzarMirando As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdSaveWorldSettings As System.Windows.Forms.Button
+    Friend WithEvents cmdLoadWorldSettings As System.Windows.Forms.Button
+End Class
