@@ -12,7 +12,7 @@ Partial Public Class Form1
 
     Private Transparencia As Boolean
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' DoubleBuffered is a protected property, so it is set through reflection to reduce
         ' flicker while the grids repaint.
         Me.GetType.InvokeMember("DoubleBuffered", _
@@ -59,6 +59,8 @@ Partial Public Class Form1
                 Juego(g).A_igual_B, Juego(g).A_diferente_B)
             DataGridView0.Rows(g).Cells(1).Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Next
+        ' Mono does not apply AutoSizeRowsMode to added rows, and text taller than a row is not drawn.
+        DataGridView0.AutoResizeRows()
 
         RebuscarControles(Me)
 

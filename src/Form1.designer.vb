@@ -1,6 +1,10 @@
 Partial Class Form1
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Friend WithEvents cmdIntermedios As System.Windows.Forms.Button
     Friend WithEvents hsbColumnas As System.Windows.Forms.HScrollBar
     Friend WithEvents vsbFilas As System.Windows.Forms.VScrollBar

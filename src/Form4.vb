@@ -36,6 +36,64 @@ Public Class Form4
         End If
     End Sub
 
+    ''' <summary>
+    ''' Creates the selectors, the caste and species check boxes and the axis captions: 0 to 100 %
+    ''' every 10 % beside the Y axis and generations 0 to 1000 every 100 under the X axis, placed
+    ''' with the transform of DibujarEjes.
+    ''' </summary>
+    Private Sub PonerRotulos()
+        Dim Textos() As String = {"Castes: cooperation", "Species: % of population", "Species: bars"}
+        For i As Byte = 0 To 2
+            chkSelector(i) = New CheckBox()
+            chkSelector(i).Text = Textos(i)
+            chkSelector(i).Tag = i
+            chkSelector(i).AutoSize = True
+            chkSelector(i).Location = New Point(700 + i * 140, 655)
+            chkSelector(i).Checked = (i <> 1)
+            Me.Controls.Add(chkSelector(i))
+            AddHandler chkSelector(i).Click, AddressOf chkSelector_Click
+        Next
+        Label1.Visible = True
+        Label2.Visible = True
+        For i As Byte = 1 To 10
+            chkCasta(i) = New CheckBox()
+            chkCasta(i).Text = CStr(i)
+            chkCasta(i).BackColor = GenoType.ColorCasta(i)
+            chkCasta(i).Size = New Size(45, 17)
+            chkCasta(i).Location = New Point(10 + (i - 1) * 50, 652)
+            chkCasta(i).Checked = True
+            Me.Controls.Add(chkCasta(i))
+            AddHandler chkCasta(i).Click, AddressOf chkCasta_Click
+        Next
+        Dim n As Long
+        For i As Byte = 0 To 20
+            ' The same species that RegistroExitoEspecies draws for box i gives its colour.
+            n = i
+            If Mundo_2.chkMutacionLimitada.Checked = False Then n = Variables_Globales.Recuento(Variables_Globales.Generacion, i, 0)
+            chkEspecie(i) = New CheckBox()
+            chkEspecie(i).Text = CStr(i)
+            chkEspecie(i).BackColor = Variables_Globales.Gene(n).ColorinFondo
+            chkEspecie(i).ForeColor = Variables_Globales.Gene(n).ColorinFuente
+            chkEspecie(i).Size = New Size(45, 17)
+            chkEspecie(i).Location = New Point(10 + i * 50, 602)
+            Me.Controls.Add(chkEspecie(i))
+            AddHandler chkEspecie(i).Click, AddressOf chkEspecie_Click
+        Next
+        For i As Byte = 0 To 21
+            lblRotulo(i) = New Label()
+            lblRotulo(i).AutoSize = True
+            lblRotulo(i).Font = New Font("Microsoft Sans Serif", 7, FontStyle.Regular)
+            If i <= 10 Then
+                lblRotulo(i).Text = i * 10 & " %"
+                lblRotulo(i).Location = New Point(2, PictureBox1.Top + 509 - CInt(i * 48.5) - 6)
+            Else
+                lblRotulo(i).Text = CStr((i - 11) * 100)
+                lblRotulo(i).Location = New Point(PictureBox1.Left + 20 + (i - 11) * 100 - 8, PictureBox1.Bottom + 2)
+            End If
+            Me.Controls.Add(lblRotulo(i))
+        Next
+    End Sub
+
     Private Sub PonerBarrasEspecies()
         Dim i As Byte = 0
         Do
@@ -157,7 +215,7 @@ Public Class Form4
                     ' 125, the 25 % line.
                     Y1Gen = Math.Round(RegSigno(n, j - 1) / Variables_Globales.XnYn * 500, 2)
                     Y2Gen = Math.Round(RegSigno(n, j) / Variables_Globales.XnYn * 500, 2)
-                    g.DrawLine(Pen2, j, Y1Gen, j - 1, Y2Gen)
+                    g.DrawLine(Pen2, j - 1, Y1Gen, j, Y2Gen)
                 Next j
             End If
         Next i

@@ -169,6 +169,13 @@ Partial Public Class Mundo_2
         ' The vertical bar is shown inverted: a value of 1 shows as 3.
         lblStepXY.Text = hsbStepX.Value & " - " & (4 - vsbStepY.Value)
     End Sub
+    ' During Scroll the bar's Value still holds the old value, so the new one comes from e.
+    Private Sub RescaleTrackBar1Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs)
+        lblStepXY.Text = e.NewValue & " - " & (4 - vsbStepY.Value)
+    End Sub
+    Private Sub RescaleTrackBar2Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs)
+        lblStepXY.Text = hsbStepX.Value & " - " & (4 - e.NewValue)
+    End Sub
     Private Sub RadioButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton12.Click
         DataGridView7.Columns(1).Visible = False
         DataGridView7.Columns(2).Visible = True

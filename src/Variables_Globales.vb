@@ -36,7 +36,7 @@ Module Variables_Globales
 
     Public Cuota(1000, 11, 2) As Single
     Public Recuento(1000, 30, 1) As Int64
-    Public NombreGen(95) As String
+    Public NombreGen(97) As String
 
     ''' <summary>
     ''' As a value type, an assignment such as EquilibrioFC(z).F = i updates the array element
