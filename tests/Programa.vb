@@ -1,19 +1,38 @@
+Imports System.Reflection
+
 ' The program's globals live in modules, so the tests run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>
-''' Opens the program's main window as its start does, once for all the tests.
-''' </summary>
+' Opens the program's windows as a user does: the main window as the start opens it, the World
+' from its button.
 Module Programa
-    Private Abierto As Boolean
-
     Public Function Principal() As Form1
         Dim F As Form1 = Global.WindowsApplication3.My.MyProject.Forms.Form1
-        If Not Abierto Then
+        If Not F.Visible Then
             F.Show()
             Application.DoEvents()
-            Abierto = True
         End If
         Return F
     End Function
+
+    Public Function Mundo() As Mundo_2
+        Dim M As Mundo_2 = Global.WindowsApplication3.My.MyProject.Forms.Mundo_2
+        If Not M.Visible Then
+            Principal().cmdWorld.PerformClick()
+            Application.DoEvents()
+        End If
+        Return M
+    End Function
+
+    ' Presses a mouse button on a control, raising its MouseDown as a press on the screen does.
+    Public Sub Pulsar(ByVal Control As Control, ByVal Boton As MouseButtons)
+        Disparar(Control, "OnMouseDown", New MouseEventArgs(Boton, 1, 5, 5, 0))
+    End Sub
+
+    ' Raises an event of a control through its protected On... method, as a user's action does.
+    Public Sub Disparar(ByVal Control As Control, ByVal Metodo As String, ByVal e As EventArgs)
+        Control.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, _
+            New Type() {e.GetType()}, Nothing).Invoke(Control, New Object() {e})
+        Application.DoEvents()
+    End Sub
 End Module

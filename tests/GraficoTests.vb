@@ -1,0 +1,29 @@
+Public Class GraficoTests
+    <Fact>
+    Sub ElGraficoMuestraSelectoresCastasYEspecies()
+        Dim M As Mundo_2 = Mundo()
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        M.cmdChart.PerformClick()
+        Application.DoEvents()
+        Dim G As Form4 = Global.WindowsApplication3.My.MyProject.Forms.Form4
+        Dim Casillas = G.Controls.OfType(Of CheckBox)().ToList()
+        Assert.Equal(3 + 10 + 21, Casillas.Count)
+        Dim Antes As Bitmap = CType(G.PictureBox1.Image.Clone(), Bitmap)
+        ' Unticking every caste leaves only the axes.
+        For Each Casta As CheckBox In Casillas.Where(Function(c) c.Location.Y = 652)
+            Disparar(Casta, "OnClick", EventArgs.Empty)
+        Next
+        Assert.True(Distintos(Antes, CType(G.PictureBox1.Image, Bitmap)))
+        G.Close()
+    End Sub
+
+    Private Function Distintos(ByVal A As Bitmap, ByVal B As Bitmap) As Boolean
+        For x As Integer = 0 To A.Width - 1 Step 2
+            For y As Integer = 0 To A.Height - 1 Step 2
+                If A.GetPixel(x, y) <> B.GetPixel(x, y) Then Return True
+            Next
+        Next
+        Return False
+    End Function
+End Class
