@@ -47,8 +47,8 @@ Public Class Form4
             chkSelector(i) = New CheckBox()
             chkSelector(i).Text = Textos(i)
             chkSelector(i).Tag = i
-            chkSelector(i).AutoSize = True
-            chkSelector(i).Location = New Point(700 + i * 140, 655)
+            chkSelector(i).Size = New Size(170, 20)
+            chkSelector(i).Location = New Point(btnSavePicture.Right + 20 + i * 170, btnSavePicture.Top)
             chkSelector(i).Checked = (i <> 1)
             Me.Controls.Add(chkSelector(i))
             AddHandler chkSelector(i).Click, AddressOf chkSelector_Click
@@ -60,7 +60,7 @@ Public Class Form4
             chkCasta(i).Text = CStr(i)
             chkCasta(i).BackColor = GenoType.ColorCasta(i)
             chkCasta(i).Size = New Size(45, 17)
-            chkCasta(i).Location = New Point(10 + (i - 1) * 50, 652)
+            chkCasta(i).Location = New Point(10 + (i - 1) * 50, Label2.Bottom + 4)
             chkCasta(i).Checked = True
             Me.Controls.Add(chkCasta(i))
             AddHandler chkCasta(i).Click, AddressOf chkCasta_Click
@@ -75,20 +75,23 @@ Public Class Form4
             chkEspecie(i).BackColor = Variables_Globales.Gene(n).ColorinFondo
             chkEspecie(i).ForeColor = Variables_Globales.Gene(n).ColorinFuente
             chkEspecie(i).Size = New Size(45, 17)
-            chkEspecie(i).Location = New Point(10 + i * 50, 602)
+            chkEspecie(i).Location = New Point(10 + i * 50, Label1.Bottom + 4)
             Me.Controls.Add(chkEspecie(i))
             AddHandler chkEspecie(i).Click, AddressOf chkEspecie_Click
         Next
+        ' DibujarEjes puts Y (500 = 100 %) at pixel 0.97 * (Height - 15 - Y) and generation X at
+        ' pixel X + 20.
+        Dim Cero As Single = 0.97! * (PictureBox1.Height - 15)
         For i As Byte = 0 To 21
             lblRotulo(i) = New Label()
-            lblRotulo(i).AutoSize = True
+            lblRotulo(i).Size = New Size(36, 12)
             lblRotulo(i).Font = New Font("Microsoft Sans Serif", 7, FontStyle.Regular)
             If i <= 10 Then
                 lblRotulo(i).Text = i * 10 & " %"
-                lblRotulo(i).Location = New Point(2, PictureBox1.Top + 509 - CInt(i * 48.5) - 6)
+                lblRotulo(i).Location = New Point(PictureBox1.Left - 38, PictureBox1.Top + CInt(Cero - i * 48.5) - 6)
             Else
                 lblRotulo(i).Text = CStr((i - 11) * 100)
-                lblRotulo(i).Location = New Point(PictureBox1.Left + 20 + (i - 11) * 100 - 8, PictureBox1.Bottom + 2)
+                lblRotulo(i).Location = New Point(PictureBox1.Left + 20 + (i - 11) * 100 - 10, PictureBox1.Bottom + 2)
             End If
             Me.Controls.Add(lblRotulo(i))
         Next

@@ -307,6 +307,8 @@ Partial Public Class Mundo_2
                     Next i
                 Next j
         End Select
+        ' Mono does not repaint a grid whose cells change only their style.
+        DataGridView1.Invalidate()
     End Sub
 
     Private Sub cmdNuevoMundo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdNuevoMundo.MouseDown

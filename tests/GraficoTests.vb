@@ -11,7 +11,7 @@ Public Class GraficoTests
         Assert.Equal(3 + 10 + 21, Casillas.Count)
         Dim Antes As Bitmap = CType(G.PictureBox1.Image.Clone(), Bitmap)
         ' Unticking every caste leaves only the axes.
-        For Each Casta As CheckBox In Casillas.Where(Function(c) c.Location.Y = 652)
+        For Each Casta As CheckBox In Casillas.Skip(3).Take(10)
             Disparar(Casta, "OnClick", EventArgs.Empty)
         Next
         Assert.True(Distintos(Antes, CType(G.PictureBox1.Image, Bitmap)))

@@ -4,7 +4,7 @@ Public Class JuegosTests
         Dim F As Form1 = Principal()
         Assert.Equal("Prisoner's dilemma", F.DataGridView0.Item(1, 1).Value)
         Assert.Equal("Stag hunt", F.DataGridView0.Item(1, 2).Value)
-        Assert.Equal(5.0!, CSng(F.DataGridView1.Item(0, 1).Value))
+        Assert.Equal(10.0!, CSng(F.DataGridView1.Item(0, 1).Value))
         Assert.Equal("1", F.lblEquilibrios1.Text)
     End Sub
 
@@ -25,12 +25,12 @@ Public Class JuegosTests
     <Fact>
     Sub LosRangosYLosGemelosNegados()
         Principal()
-        ' Prisoner's dilemma, player 1: 5 > 3 > 1 > 0.
+        ' Prisoner's dilemma, player 1: 10 > 6 > 2 > 0.
         Assert.Equal(1.0!, PagoJ1(1, 1, 0, 0, 1))
         Assert.Equal(0.67!, PagoJ1(1, 0, 0, 0, 1))
         Assert.Equal(0.0!, PagoJ1(1, 0, 1, 0, 1))
-        ' Equity of payoffs 0 and 5: 2.5 - 5.
-        Assert.Equal(-2.5!, PagoJ3(1, 0, 1, 0))
+        ' Equity of payoffs 0 and 10: 5 - 10.
+        Assert.Equal(-5.0!, PagoJ3(1, 0, 1, 0))
         For Fx As Integer = 1 To MaxFx Step 23
             Assert.Equal(-PagoJ2(1, 0, 1, Fx, 0), PagoJ2(1, 0, 1, Fx + MaxFx, 0))
             Assert.Equal(1 - PagoJ1(1, 1, 1, Fx, 1), PagoJ1(1, 1, 1, Fx + MaxFx, 1), 2)
