@@ -197,3 +197,91 @@ Partial Public Class frmFuncion_Funciones_7
   '==========================================================================================
 
 End Class
+
+Partial Public Class frmFuncion_Funciones_7
+
+  ' Builds what the editor's code reads: the pictures of the two function grids, the grids
+  ' themselves, the pool of the 20 edit strategies, the margins, the mutants of the last
+  ' generation, and the handlers the controls have no Handles clause for.
+  Private Sub frmFuncion_Funciones_7_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Dim pcb As PictureBox, dg As DataGridView
+    For j As Byte = 1 To 2
+      pcb = TabPage1.Controls("pcbFunciones" & CStr(j))
+      bit(j) = New Bitmap(pcb.Width, pcb.Height)
+      g(j) = Graphics.FromImage(bit(j))
+
+      ' Row 0 the sign, row 1 the Fx and row 2 the degree; columns 0 to 10 the levels, 11 and 12
+      ' "no data" and 13 the evaluation.
+      dg = TabPage1.Controls("DataGridView" & CStr(j))
+      dg.ColumnCount = 14
+      dg.RowCount = 3
+      For c As Byte = 0 To 13
+        dg.Columns(c).Width = EscalaX
+      Next
+      AddHandler dg.CellClick, AddressOf DataGridView_CellClick
+      AddHandler dg.CellDoubleClick, AddressOf DataGridView_CellDoubleClick
+    Next
+
+    ' Column 0 loads the slot into the editor, 1 stores the editor's genome in it, 3 is the name,
+    ' 4 the participation and 5 the mutation share.
+    Dim Anchos() As Integer = {20, 20, 25, 154, 50, 50}
+    Dim Cabeceras() As String = {"", "", "#", "Name", "%", "Muta"}
+    DataGridView5.ColumnCount = 6
+    DataGridView5.RowCount = 20
+    For c As Byte = 0 To 5
+      DataGridView5.Columns(c).Width = Anchos(c)
+      DataGridView5.Columns(c).HeaderText = Cabeceras(c)
+    Next
+    For J As Short = 1 To 20
+      DataGridView5.Item(0, J - 1).Value = "<"
+      DataGridView5.Item(1, J - 1).Value = ">"
+      DataGridView5.Item(2, J - 1).Value = J
+      DataGridView5.Item(3, J - 1).Value = Gene(GenePoolBuffer + J).Nombre
+      DataGridView5.Item(3, J - 1).Style.BackColor = Gene(GenePoolBuffer + J).ColorinFondo
+      DataGridView5.Item(3, J - 1).Style.ForeColor = Gene(GenePoolBuffer + J).ColorinFuente
+      DataGridView5.Item(4, J - 1).Value = Gene(GenePoolBuffer + J).Individuos
+      DataGridView5.Item(5, J - 1).Value = Gene(GenePoolBuffer + J).Individuos
+    Next
+    ParticipacionesCellEndEdit(DataGridView5, Gene, 4, 0, 0, 19, GenePoolBuffer + 1)
+    ParticipacionesCellEndEdit(DataGridView5, Gene, 5, 0, 0, 19, GenePoolBuffer + 1)
+
+    ' Row r holds Margen(r + 1) in the units of the grid.
+    dgvMargenes.ColumnCount = 2
+    dgvMargenes.RowCount = 18
+    dgvMargenes.Columns(0).HeaderText = "Min"
+    dgvMargenes.Columns(1).HeaderText = "Max"
+    For r As Integer = 0 To 17
+      dgvMargenes.Rows(r).HeaderCell.Value = CStr(r + 1)
+      dgvMargenes.Item(0, r).Value = Margen(r + 1).InferiorActual / Margen(r + 1).Escala
+      dgvMargenes.Item(1, r).Value = Margen(r + 1).SuperiorActual / Margen(r + 1).Escala
+    Next
+
+    ' One row a mutant: the player, the mutation code, its class, then its past, inherited and
+    ' present species, which the radio buttons 1 to 3 show.
+    Cabeceras = New String() {"Player", "Gene", "Class", "Past", "Inherited", "Mutated"}
+    DataGridView6.ColumnCount = 6
+    For c As Byte = 0 To 5
+      DataGridView6.Columns(c).HeaderText = Cabeceras(c)
+      DataGridView6.Columns(c).Width = 53
+    Next
+    For con As Integer = 1 To 100
+      Dim Jugador As Short = Mutantes(con, 0)
+      If Jugador = 0 Then Exit For
+      With Individuo(Jugador)
+        DataGridView6.Rows.Add(Jugador, Mutantes(con, 1), .CastaPresente, .EspeciePasada, .EspecieAntesDeMutar, .EspeciePresente)
+      End With
+    Next
+
+    RebuscarControles(TabPage1)
+    For i As Byte = 0 To 2
+      AddHandler CType(TabPage1.Controls("hsbTipoBusqueda" & CStr(i)), HScrollBar).Scroll, AddressOf TipoBusqueda
+      AddHandler CType(GroupBox1.Controls("RadioButton" & CStr(i + 1)), RadioButton).Click, AddressOf RadioButtonClick
+    Next
+    For i As Byte = 0 To 5
+      AddHandler CType(TabPage1.Controls("hsbColor" & CStr(i)), HScrollBar).Scroll, AddressOf Colorines
+    Next
+    AddHandler TabPage1.Click, AddressOf TabPage1_Click
+    AddHandler txtJugador.Validated, AddressOf txtJugador_Validated
+  End Sub
+
+End Class

@@ -1,0 +1,22 @@
+Public Class EditorTests
+    <Fact>
+    Sub ElEditorMuestraElGenomaYGuardaEnUnaRanura()
+        Dim M As Mundo_2 = Mundo()
+        M.cmdEditorEstrategias.PerformClick()
+        Application.DoEvents()
+        Dim E As frmFuncion_Funciones_7 = Global.WindowsApplication3.My.MyProject.Forms.frmFuncion_Funciones_7
+        Dim Central As Short = CShort(M.DataGridView4.Columns(0).HeaderText)
+        Dim Especie As Short = Individuo(Central).EspeciePasada
+        Assert.Equal(14, E.DataGridView1.ColumnCount)
+        For c As Integer = 0 To 13
+            Assert.Equal(Gene(Especie).PropiaFx(c), CInt(E.DataGridView1.Item(c, 1).Value))
+            Assert.Equal(Gene(Especie).AjenaFx(c), CInt(E.DataGridView2.Item(c, 1).Value))
+        Next
+        Assert.Equal("No name 2", E.DataGridView5.Item(3, 1).Value)
+        ' Column 1 of the pool stores the editor's genome in that slot.
+        Disparar(E.DataGridView5, "OnCellClick", New DataGridViewCellEventArgs(1, 1))
+        Assert.Equal(Gene(Especie).PropiaFx(5), Gene(GenePoolBuffer + 2).PropiaFx(5))
+        Assert.Equal(Gene(Especie).Profundidad, Gene(GenePoolBuffer + 2).Profundidad)
+        E.Close()
+    End Sub
+End Class
