@@ -72,7 +72,7 @@ Module Equilibrios_Evaluacion
         BuscarEquilibrios(Juego, MejorF, MejorC, OptmF, OptmC, GrimF, GrimC, Simultaneas, Mundo_2.chkPayOffDominant.Checked, MovEfectivo)
         ' InfoPartialAjena becomes the Boolean Transparencia here, so any nonzero value passes as
         ' True.
-        Return SeleccionarUnEquilibrio(InfoPartialAjena, QuienMueve)
+        Return SeleccionarUnEquilibrio(InfoPartialAjena, QuienMueve, Juego)
     End Function
 
     ''' <summary>
@@ -473,7 +473,7 @@ ByVal Max1 As Boolean, ByVal Max2 As Boolean, ByVal Imperativo1 As Short, ByVal 
     ''' Returns this player's move. A decision below 99 is forced, an empty list gives a random
     ''' move, and otherwise one listed equilibrium is picked at random.
     ''' </summary>
-    Public Function SeleccionarUnEquilibrio(ByVal Transparencia As Boolean, ByVal Jugador As Byte) As Byte
+    Public Function SeleccionarUnEquilibrio(ByVal Transparencia As Boolean, ByVal Jugador As Byte, Optional ByVal j As Byte = 0) As Byte
         If ActualDecision < 99 Then
             If Jugador = 1 Then
                 ' Forced decisions pack the row as tens and the column as units, so 23 gives row 2
@@ -490,11 +490,11 @@ ByVal Max1 As Boolean, ByVal Max2 As Boolean, ByVal Imperativo1 As Short, ByVal 
             'al número de equilibrios y a loos ped¡dos de tirar. 
         ElseIf Equilibrio(0).F = 0 Then
             If Jugador = 1 Then
-                ' Rnd is in [0,1), so this gives a uniform move in 0..Filas. The bounds come from
-                ' game 0, not from the game that was searched.
-                Return Int(Rnd() * (Juego(0).Filas + 1))
+                ' Rnd is in [0,1), so this gives a uniform move in 0..Filas of game j, the game
+                ' that was searched.
+                Return Int(Rnd() * (Juego(j).Filas + 1))
             ElseIf Jugador = 2 Then
-                Return Int(Rnd() * (Juego(0).Columnas + 1))
+                Return Int(Rnd() * (Juego(j).Columnas + 1))
             Else
                 Debugger.Break()
             End If

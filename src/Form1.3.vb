@@ -229,16 +229,16 @@ Partial Public Class Form1
         PintarEquilibrios()
     End Sub
 
-    Private Sub DataGridView1_Leave(ByVal sender As DataGridView, ByVal e As System.EventArgs)
+    Private Sub DataGridView1_Leave(ByVal sender As DataGridView, ByVal e As System.EventArgs) Handles DataGridView1.Leave
     End Sub
 
-    Private Sub DataGridView1_LostFocus(ByVal sender As DataGridView, ByVal e As System.EventArgs)
+    Private Sub DataGridView1_LostFocus(ByVal sender As DataGridView, ByVal e As System.EventArgs) Handles DataGridView1.LostFocus
         DataGridView1.ClearSelection()
     End Sub
-    Private Sub DataGridView1_GotFocus(ByVal sender As DataGridView, ByVal e As System.EventArgs)
+    Private Sub DataGridView1_GotFocus(ByVal sender As DataGridView, ByVal e As System.EventArgs) Handles DataGridView1.GotFocus
     End Sub
 
-    Private Sub DataGridView1_CellLeave(ByVal sender As DataGridView, ByVal e As System.EventArgs)
+    Private Sub DataGridView1_CellLeave(ByVal sender As DataGridView, ByVal e As System.EventArgs) Handles DataGridView1.CellLeave
         Dim f As Byte = CByte(DataGridView1.CurrentCell.RowIndex)
         Dim c As Byte = CByte(DataGridView1.CurrentCell.ColumnIndex)
         lblDebug.Text = CStr(f) & " - " & CStr(c)
@@ -327,11 +327,11 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub txtFx5_TextChanged(ByVal sender As TextBox, ByVal e As System.EventArgs)
+    Private Sub txtFx5_TextChanged(ByVal sender As TextBox, ByVal e As System.EventArgs) Handles txtFx5.TextChanged
         ComprobarFxControl()
     End Sub
 
-    Private Sub chkMaximizer5_Click(ByVal sender As CheckBox, ByVal e As System.EventArgs)
+    Private Sub chkMaximizer5_Click(ByVal sender As CheckBox, ByVal e As System.EventArgs) Handles chkMaximizer5.Click
         ComprobarFxControl()
     End Sub
 

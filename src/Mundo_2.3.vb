@@ -331,6 +331,10 @@ siguienteIteracion:
 
         RecuentoEspecies()
         MarcarVecindario(DataGridView2.Item(2, 4).Value, True, 0)
+        ' Historial was rebuilt, so the central player's plays are listed again and the rival's
+        ' old ones dropped.
+        LlenarHistorial(DataGridView4.Columns(0).HeaderText, DataGridView3, DataGridView4)
+        DataGridView5.RowCount = 0
 
         PintarMapa()
         lblCoopGlobal.Text = Cuota(Generacion, 0, 0) & " -> " & Math.Round(Cuota(Generacion, 0, 1) / Cuota(Generacion, 0, 0), 4)
@@ -347,7 +351,8 @@ siguienteIteracion:
         ' With Filtro cleared, the next header click in DataGridView3 filters again.
         Filtro = False
         DataGridView1.ClearSelection()
-        MarcarVecindario(DataGridView1.CurrentCell.Value, False, 0)
+        ' The cell shows the caste in the classes view, so the individual comes from its place.
+        MarcarVecindario(e.RowIndex * Xn + e.ColumnIndex + 1, False, 0)
 
     End Sub
 
@@ -524,6 +529,7 @@ siguienteIteracion:
     Private Sub DataGridView3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView3.KeyUp
 
         ' Column 0 is forced so keyboard moves show the play details.
+        If DataGridView3.CurrentCell Is Nothing Then Exit Sub
         Dim e2 As New DataGridViewCellEventArgs(0, DataGridView3.CurrentCell.RowIndex)
         DataGridView3_CellClick(DataGridView3, e2)
 
@@ -600,6 +606,7 @@ siguienteIteracion:
 
     Private Sub DataGridView5_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView5.KeyUp
 
+        If DataGridView5.CurrentCell Is Nothing Then Exit Sub
         Dim e2 As New DataGridViewCellEventArgs(0, DataGridView5.CurrentCell.RowIndex)
         DataGridView5_CellClick(DataGridView5, e2)
 
