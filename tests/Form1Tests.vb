@@ -1,0 +1,69 @@
+Public Class Form1Tests
+    Private Sub Elegir(ByVal F As Form1, ByVal Fila As Integer)
+        Disparar(F.DataGridView0, "OnCellClick", New DataGridViewCellEventArgs(1, Fila))
+    End Sub
+
+    <Fact>
+    Sub ElegirUnJuegoLoCopiaEnElDeTrabajo()
+        Dim F As Form1 = Principal()
+        Elegir(F, 2)
+        Assert.Equal("Stag hunt", F.lblJuego0.Text)
+        Assert.Equal(8.0!, PagoJ1(0, 0, 0, 0, 0))
+        Assert.Equal("2", F.lblEquilibrios1.Text)
+        Elegir(F, 9)
+        Assert.Equal("3 x 3", F.lblDimensiones.Text)
+        Assert.Equal("0", F.lblEquilibrios1.Text)
+    End Sub
+
+    <Fact>
+    Sub UnPagoEditadoQuedaEntreCeroYDiez()
+        Dim F As Form1 = Principal()
+        Elegir(F, 1)
+        F.DataGridView1.Item(0, 0).Value = 15
+        Disparar(F.DataGridView1, "OnCellEndEdit", New DataGridViewCellEventArgs(0, 0))
+        Assert.Equal(10.0!, PagoJ1(0, 0, 0, 0, 0))
+        F.DataGridView1.Item(1, 1).Value = -3
+        Disparar(F.DataGridView1, "OnCellEndEdit", New DataGridViewCellEventArgs(1, 1))
+        Assert.Equal(0.0!, PagoJ2(0, 1, 0, 0, 0))
+        Assert.Equal(0.0!, CSng(F.DataGridView1.Item(1, 1).Value))
+    End Sub
+
+    <Fact>
+    Sub LosTresMetodosDeInterpolacion()
+        Dim F As Form1 = Principal()
+        ' Corners p00 = 8, p01 = 0, p10 = 4, p11 = 2.
+        F.cmdIntermedios.Text = "=|="
+        Assert.Equal(3.5!, Intermedio(8, 0, 4, 2, 0.5, 0.5))
+        F.cmdIntermedios.Text = "/"
+        Assert.Equal(2.0!, Intermedio(8, 0, 4, 2, 0.5, 0.5))
+        Assert.Equal(3.0!, Intermedio(8, 0, 4, 2, 0.5, 0.75))
+        F.cmdIntermedios.Text = "\"
+        Assert.Equal(5.0!, Intermedio(8, 0, 4, 2, 0.5, 0.5))
+        Assert.Equal(4.5!, Intermedio(8, 0, 4, 2, 0.5, 0.75))
+        F.cmdIntermedios.Text = "=|="
+    End Sub
+
+    <Fact>
+    Sub LasBarrasDeAltruismoCambianElEquilibrio()
+        Dim F As Form1 = Principal()
+        Elegir(F, 1)
+        Assert.Equal(Color.Green, F.DataGridView2.Item(2, 1).Style.BackColor)
+        For Each Barra As HScrollBar In {F.hsbEgo1, F.hsbAlter1, F.hsbEgo2, F.hsbAlter2}
+            Dim Valor As Integer = If(Barra.Name.StartsWith("hsbEgo"), 0, 100)
+            Disparar(Barra, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, Valor))
+        Next
+        Assert.Equal(CStr(EgoAlter_to_Fx(0, 20)), F.txtFx1.Text)
+        Assert.Equal("1", F.lblEquilibrios1.Text)
+        Assert.Equal(Color.Green, F.DataGridView2.Item(0, 0).Style.BackColor)
+        Assert.Equal(Color.White, F.DataGridView2.Item(2, 1).Style.BackColor)
+    End Sub
+
+    <Fact>
+    Sub LaEtiquetaDeLaEvaluacionDelUsuario()
+        Dim F As Form1 = Principal()
+        F.txtFx5.Text = "231"
+        Assert.Equal("Some player's evaluation", F.Label10.Text)
+        F.txtFx5.Text = CStr(FxControl)
+        Assert.Equal("User's evaluation", F.Label10.Text)
+    End Sub
+End Class

@@ -1,0 +1,29 @@
+Public Class MundoTests
+    <Fact>
+    Sub UnMundoNuevoJuegaUnaGeneracion()
+        Dim M As Mundo_2 = Mundo()
+        Pulsar(M.cmdNuevoMundo, MouseButtons.Left)
+        Assert.Equal(0, Generacion)
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Assert.Equal("1", M.lblGeneracion.Text)
+        Assert.True(Cuota(1, 0, 0) > 0)
+        Assert.Contains(Individuo.Skip(1), Function(i) i.Puntos > 0)
+    End Sub
+
+    <Fact>
+    Sub InspeccionarUnaCeldaTambienEnLaVistaDeClases()
+        Dim M As Mundo_2 = Mundo()
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Disparar(M.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(3, 2))
+        Assert.Equal("66", M.DataGridView4.Columns(0).HeaderText)
+        Assert.Equal(Historial(66, 0, 0), M.DataGridView3.RowCount)
+        M.RadioButton13.PerformClick()
+        Disparar(M.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(4, 2))
+        Assert.Equal("67", M.DataGridView4.Columns(0).HeaderText)
+        M.RadioButton12.PerformClick()
+        ' The next generation lists the central player's new plays.
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Assert.Equal(Historial(67, 0, 0), M.DataGridView3.RowCount)
+        Assert.Equal(0, M.DataGridView5.RowCount)
+    End Sub
+End Class
