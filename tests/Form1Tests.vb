@@ -1,5 +1,11 @@
 Public Class Form1Tests
+    ' Both players maximise function 231 (ego 1), as at the start, then game Fila is chosen.
     Private Sub Elegir(ByVal F As Form1, ByVal Fila As Integer)
+        For i As Integer = 1 To 4
+            CType(F.Controls("chkMaximizer" & i), CheckBox).Checked = True
+            F.Controls("txtFx" & i).Text = CStr(MaxFx)
+            Fx_Controles(CType(F.Controls("txtFx" & i), TextBox))
+        Next
         Disparar(F.DataGridView0, "OnCellClick", New DataGridViewCellEventArgs(1, Fila))
     End Sub
 
@@ -65,5 +71,23 @@ Public Class Form1Tests
         Assert.Equal("Some player's evaluation", F.Label10.Text)
         F.txtFx5.Text = CStr(FxControl)
         Assert.Equal("User's evaluation", F.Label10.Text)
+    End Sub
+End Class
+
+Public Class ArchivoDeJuegosTests
+    <Fact>
+    Sub GuardarYCargarDevuelveLosMismosJuegos()
+        Dim F As Form1 = Principal()
+        Dim Ruta As String = IO.Path.Combine(IO.Path.GetTempPath(), "juegos_prueba.gms")
+        IO.File.Delete(Ruta)
+        ConArchivo(Ruta, AddressOf F.cmdSaveGames.PerformClick)
+        Assert.True(IO.File.Exists(Ruta))
+        Dim Pago As Single = PagoJ1(3, 1, 0, 0, 0), Nombre As String = Juego(3).Nombre
+        PagoJ1(3, 1, 0, 0, 0) = 0 : Juego(3).Nombre = "x" : Juego(9).Filas = 1
+        ConArchivo(Ruta, AddressOf F.cmdLoadGames.PerformClick)
+        Assert.Equal(Pago, PagoJ1(3, 1, 0, 0, 0))
+        Assert.Equal(Nombre, Juego(3).Nombre)
+        Assert.Equal(CByte(2), Juego(9).Filas)
+        Assert.Equal(Nombre, F.DataGridView0.Item(1, 3).Value)
     End Sub
 End Class

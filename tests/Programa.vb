@@ -36,3 +36,28 @@ Module Programa
         Application.DoEvents()
     End Sub
 End Module
+
+' Answers the next file dialog with Ruta, as a user types a name and accepts.
+Module Dialogos
+    Public Sub ConArchivo(ByVal Ruta As String, ByVal Accion As Action)
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms
+                                   If F.AcceptButton IsNot Nothing AndAlso F.GetType().Assembly Is GetType(Form).Assembly Then
+                                       T.Stop()
+                                       Dim Nombre As ComboBox = Todos(F).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                       Nombre.Text = Ruta
+                                       F.AcceptButton.PerformClick()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+        Accion()
+        T.Dispose()
+    End Sub
+
+    Private Function Todos(ByVal Padre As Control) As IEnumerable(Of Control)
+        Return Padre.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Todos(c)))
+    End Function
+End Module
