@@ -20,3 +20,23 @@ Public Class EditorTests
         E.Close()
     End Sub
 End Class
+
+Public Class ArchivoDeEstrategiasTests
+    <Fact>
+    Sub GuardarYCargarLas20Estrategias()
+        Dim M As Mundo_2 = Mundo()
+        M.cmdEditorEstrategias.PerformClick()
+        Application.DoEvents()
+        Dim E As frmFuncion_Funciones_7 = Global.WindowsApplication3.My.MyProject.Forms.frmFuncion_Funciones_7
+        Dim Ruta As String = IO.Path.Combine(IO.Path.GetTempPath(), "estrategias_prueba.txt")
+        IO.File.Delete(Ruta)
+        Dim Fx As Integer = Gene(GenePoolBuffer + 7).AjenaFx(3), Nombre As String = Gene(GenePoolBuffer + 7).Nombre
+        ConArchivo(Ruta, AddressOf E.cmdSave.PerformClick)
+        Gene(GenePoolBuffer + 7).AjenaFx(3) = Fx Mod 462 + 1
+        Gene(GenePoolBuffer + 7).Nombre = "x"
+        ConArchivo(Ruta, AddressOf E.cmdLoad.PerformClick)
+        Assert.Equal(Fx, Gene(GenePoolBuffer + 7).AjenaFx(3))
+        Assert.Equal(Nombre, E.DataGridView5.Item(3, 6).Value)
+        E.Close()
+    End Sub
+End Class

@@ -27,3 +27,26 @@ Public Class MundoTests
         Assert.Equal(0, M.DataGridView5.RowCount)
     End Sub
 End Class
+
+Public Class ArchivoDeMundoTests
+    <Fact>
+    Sub GuardarYCargarLosAjustesDelMundo()
+        Dim M As Mundo_2 = Mundo()
+        Dim Ruta As String = IO.Path.Combine(IO.Path.GetTempPath(), "mundo_prueba.wld")
+        IO.File.Delete(Ruta)
+        M.RadioButton10.Checked = True
+        M.chkRacismo.Checked = True
+        M.txtReplicExp.Text = "2"
+        ConArchivo(Ruta, AddressOf M.cmdSaveWorldSettings.PerformClick)
+        M.RadioButton09.Checked = True
+        M.chkRacismo.Checked = False
+        M.txtReplicExp.Text = "1"
+        ConArchivo(Ruta, AddressOf M.cmdLoadWorldSettings.PerformClick)
+        Assert.True(M.RadioButton10.Checked)
+        Assert.True(M.chkRacismo.Checked)
+        Assert.Equal("2", M.txtReplicExp.Text)
+        M.RadioButton09.Checked = True
+        M.chkRacismo.Checked = False
+        M.txtReplicExp.Text = "1"
+    End Sub
+End Class
