@@ -26,6 +26,29 @@ Public Class MundoTests
         Assert.Equal(Historial(67, 0, 0), M.DataGridView3.RowCount)
         Assert.Equal(0, M.DataGridView5.RowCount)
     End Sub
+
+    <Fact>
+    Sub LasTresReglasDeTransicionJueganUnaGeneracion()
+        Dim M As Mundo_2 = Mundo()
+        For Each Regla As RadioButton In {M.RadioButton10, M.RadioButton11, M.RadioButton09}
+            Regla.Checked = True
+            Dim Antes As Short = Generacion
+            Pulsar(M.cmdJugar, MouseButtons.Right)
+            Assert.Equal(CStr(Antes + 1), M.lblGeneracion.Text)
+            Assert.True(Cuota(Generacion, 0, 0) > 0)
+        Next
+    End Sub
+
+    <Fact>
+    Sub LaBusquedaMarcaLaCeldaEscrita()
+        Dim M As Mundo_2 = Mundo()
+        Dim B As Busquedas = Global.WindowsApplication3.My.MyProject.Forms.Busquedas
+        B.Show()
+        B.txtJugador.Text = "100"
+        Disparar(B.txtJugador, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.Equal("100", M.DataGridView4.Columns(0).HeaderText)
+        B.Close()
+    End Sub
 End Class
 
 Public Class ArchivoDeMundoTests
