@@ -17,6 +17,11 @@ Public Class EditorTests
         Disparar(E.DataGridView5, "OnCellClick", New DataGridViewCellEventArgs(1, 1))
         Assert.Equal(Gene(Especie).PropiaFx(5), Gene(GenePoolBuffer + 2).PropiaFx(5))
         Assert.Equal(Gene(Especie).Profundidad, Gene(GenePoolBuffer + 2).Profundidad)
+        ' A row of the mutants loads that player.
+        If E.DataGridView6.RowCount > 0 Then
+            Disparar(E.DataGridView6, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
+            Assert.Equal(CStr(E.DataGridView6.Item(0, 0).Value), E.txtJugador.Text)
+        End If
         E.Close()
     End Sub
 End Class

@@ -15,6 +15,12 @@ Public Class GraficoTests
             Disparar(Casta, "OnClick", EventArgs.Empty)
         Next
         Assert.True(Distintos(Antes, CType(G.PictureBox1.Image, Bitmap)))
+        Dim Ruta As String = IO.Path.Combine(IO.Path.GetTempPath(), "grafico_prueba.jpg")
+        IO.File.Delete(Ruta)
+        ConArchivo(Ruta, AddressOf G.btnSavePicture.PerformClick)
+        Using Imagen As Image = Image.FromFile(Ruta)
+            Assert.Equal(G.PictureBox1.Image.Width, Imagen.Width)
+        End Using
         G.Close()
     End Sub
 
