@@ -65,6 +65,28 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Sub ElOrdenSecuencialYGuardarEnUnaRanura()
+        Dim F As Form1 = Principal()
+        Elegir(F, 1)
+        ' Row moves first: a maximising row player facing a defector still defects.
+        F.RadioButton4.PerformClick()
+        Assert.Equal("1", F.lblEquilibrios2.Text)
+        Assert.Equal(Color.Green, F.DataGridView3.Item(2, 1).Style.BackColor)
+        F.RadioButton3.PerformClick()
+        F.hsbAsignarJuego.Value = 5
+        F.cmdAsignarJuego.PerformClick()
+        Assert.Equal(PagoJ1(1, 1, 0, 0, 0), PagoJ1(5, 1, 0, 0, 0))
+        Assert.Equal(1, Equilibrio(0).F)
+        NuevoJuegoCentavos()
+    End Sub
+
+    ' Puts matching pennies back into slot 5.
+    Private Sub NuevoJuegoCentavos()
+        PagoJ1(5, 0, 0, 0, 0) = 8 : PagoJ1(5, 1, 0, 0, 0) = 2 : PagoJ1(5, 0, 1, 0, 0) = 2 : PagoJ1(5, 1, 1, 0, 0) = 8
+        TodasLasFunciones(5)
+    End Sub
+
+    <Fact>
     Sub LaEtiquetaDeLaEvaluacionDelUsuario()
         Dim F As Form1 = Principal()
         F.txtFx5.Text = "231"

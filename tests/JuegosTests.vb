@@ -4,8 +4,11 @@ Public Class JuegosTests
         Dim F As Form1 = Principal()
         Assert.Equal("Prisoner's dilemma", F.DataGridView0.Item(1, 1).Value)
         Assert.Equal("Stag hunt", F.DataGridView0.Item(1, 2).Value)
-        Assert.Equal(10.0!, CSng(F.DataGridView1.Item(0, 1).Value))
-        Assert.Equal("1", F.lblEquilibrios1.Text)
+        Assert.Equal(10.0!, PagoJ1(1, 1, 0, 0, 0))
+        ' Matrix 0 shows the working copy, whatever game the other tests left chosen.
+        Assert.Equal(PagoJ1(0, 1, 0, 0, 0), CSng(F.DataGridView1.Item(0, 1).Value))
+        Assert.Equal(PagoJ2(0, 0, 1, 0, 0), CSng(F.DataGridView1.Item(3, 0).Value))
+        Assert.NotEqual("", F.lblEquilibrios1.Text)
     End Sub
 
     <Fact>
