@@ -2,9 +2,7 @@ Public Class EditorTests
     <Fact>
     Sub ElEditorMuestraElGenomaYGuardaEnUnaRanura()
         Dim M As Mundo_2 = Mundo()
-        M.cmdEditorEstrategias.PerformClick()
-        Application.DoEvents()
-        Dim E As frmFuncion_Funciones_7 = Global.WindowsApplication3.My.MyProject.Forms.frmFuncion_Funciones_7
+        Dim E As frmFuncion_Funciones_7 = Editor()
         Dim Central As Short = CShort(M.DataGridView4.Columns(0).HeaderText)
         Dim Especie As Short = Individuo(Central).EspeciePasada
         Assert.Equal(14, E.DataGridView1.ColumnCount)
@@ -29,10 +27,7 @@ End Class
 Public Class ArchivoDeEstrategiasTests
     <Fact>
     Sub GuardarYCargarLas20Estrategias()
-        Dim M As Mundo_2 = Mundo()
-        M.cmdEditorEstrategias.PerformClick()
-        Application.DoEvents()
-        Dim E As frmFuncion_Funciones_7 = Global.WindowsApplication3.My.MyProject.Forms.frmFuncion_Funciones_7
+        Dim E As frmFuncion_Funciones_7 = Editor()
         Dim Ruta As String = IO.Path.Combine(IO.Path.GetTempPath(), "estrategias_prueba.txt")
         IO.File.Delete(Ruta)
         Dim Fx As Integer = Gene(GenePoolBuffer + 7).AjenaFx(3), Nombre As String = Gene(GenePoolBuffer + 7).Nombre

@@ -24,6 +24,13 @@ Module Programa
         Return M
     End Function
 
+    ' Opens the strategy editor from the World's "Genome" button.
+    Public Function Editor() As frmFuncion_Funciones_7
+        Mundo().cmdEditorEstrategias.PerformClick()
+        Application.DoEvents()
+        Return Global.WindowsApplication3.My.MyProject.Forms.frmFuncion_Funciones_7
+    End Function
+
     ' Presses a mouse button on a control, raising its MouseDown as a press on the screen does.
     Public Sub Pulsar(ByVal Control As Control, ByVal Boton As MouseButtons)
         Disparar(Control, "OnMouseDown", New MouseEventArgs(Boton, 1, 5, 5, 0))
