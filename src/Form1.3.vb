@@ -325,6 +325,8 @@ Partial Public Class Form1
                 Tabla.Item(c, f).Style.BackColor = Color.White
             Next
         Next
+        ' Mono does not repaint every cell whose colour changes, so the whole table is repainted.
+        Tabla.Invalidate()
     End Sub
 
     Private Sub txtFx5_TextChanged(ByVal sender As TextBox, ByVal e As System.EventArgs) Handles txtFx5.TextChanged

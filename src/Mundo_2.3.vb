@@ -440,6 +440,8 @@ siguienteIteracion:
         Dim IndividuoNro As Integer = CShort(Y * Xn + X) + 1
 
         DataGridView1(X, Y).ToolTipText = "     " & IndividuoNro & " | Casta: " & Individuo(IndividuoNro).CastaPresente
+        ' Mono does not select while dragging, so the cell under the held button becomes the current one.
+        If Control.MouseButtons = MouseButtons.Left Then DataGridView1.CurrentCell = DataGridView1(X, Y)
 
     End Sub
 

@@ -35,6 +35,22 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Sub LasBarrasDeDimensionesYLosPagosIntermedios()
+        Dim F As Form1 = Principal()
+        Elegir(F, 1)
+        F.vsbFilas.Value = 2
+        Disparar(F.vsbFilas, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, 2))
+        Assert.Equal("3 x 2", F.lblDimensiones.Text)
+        Assert.True(F.DataGridView1.Rows(2).Visible)
+        ' Row 1 lies halfway between the corners 6 and 0 of the first column.
+        F.cmdIntermedios.PerformClick()
+        Assert.Equal(3.0!, PagoJ1(0, 1, 0, 0, 0))
+        Assert.Equal(3.0!, CSng(F.DataGridView1.Item(0, 1).Value))
+        Elegir(F, 1)
+        Assert.Equal("2 x 2", F.lblDimensiones.Text)
+    End Sub
+
+    <Fact>
     Sub LosTresMetodosDeInterpolacion()
         Dim F As Form1 = Principal()
         ' Corners p00 = 8, p01 = 0, p10 = 4, p11 = 2.
@@ -87,12 +103,98 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub LaEtiquetaDeLaEvaluacionDelUsuario()
+    Sub LosBotonesEscribenYLeenLaEvaluacionDelUsuario()
         Dim F As Form1 = Principal()
-        F.txtFx5.Text = "231"
+        Dim Antes As Short = FxControl
+        F.txtFx5.Text = "50"
         Assert.Equal("Some player's evaluation", F.Label10.Text)
-        F.txtFx5.Text = CStr(FxControl)
+        F.cmdWriteFxControl.PerformClick()
+        Assert.Equal(50S, FxControl)
         Assert.Equal("User's evaluation", F.Label10.Text)
+        Assert.Equal("50", Mundo().txtFx1.Text)
+        F.txtFx5.Text = "30"
+        F.cmdReadFxControl.PerformClick()
+        Assert.Equal("50", F.txtFx5.Text)
+        Assert.Equal("User's evaluation", F.Label10.Text)
+        F.txtFx5.Text = CStr(Antes)
+        F.cmdWriteFxControl.PerformClick()
+    End Sub
+
+    <Fact>
+    Sub LaInformacionCompletaCopiaLasFunciones()
+        Dim F As Form1 = Principal()
+        Elegir(F, 1)
+        F.RadioButton3.PerformClick()
+        F.txtFx1.Text = "100"
+        Fx_Controles(F.txtFx1)
+        Disparar(F.chkTransparencia, "OnClick", EventArgs.Empty)
+        Assert.True(F.chkTransparencia.Checked)
+        Assert.Equal("100", F.txtFx3.Text)
+        Assert.False(F.txtFx2.Enabled)
+        Assert.False(F.txtFx3.Enabled)
+        Disparar(F.chkTransparencia, "OnClick", EventArgs.Empty)
+        Assert.True(F.txtFx2.Enabled)
+        Assert.True(F.txtFx3.Enabled)
+    End Sub
+
+    <Fact>
+    Sub LaEvaluacionDelTerceroTrasElPrimerMovimiento()
+        Dim F As Form1 = Principal()
+        Elegir(F, 1)
+        F.RadioButton4.PerformClick()
+        F.chkMaximizer5.Checked = True
+        F.chkEvalPrimerMov.Checked = False
+        Disparar(F.chkEvalPrimerMov, "OnClick", EventArgs.Empty)
+        Assert.Equal(Color.Gray, F.lblValoracionC.ForeColor)
+        ' The row stays the one played; the column is the third party's best reply to it.
+        Dim Columna As Integer = Equilibrio(1).C
+        Assert.Equal(Color.Green, F.DataGridView4.Item(Columna * 2, DecisionF).Style.BackColor)
+        Disparar(F.chkEvalPrimerMov, "OnClick", EventArgs.Empty)
+        Assert.Equal(Color.Black, F.lblValoracionC.ForeColor)
+        Assert.Equal(Color.Green, F.DataGridView4.Item(DecisionC * 2, DecisionF).Style.BackColor)
+        F.chkMaximizer5.Checked = False
+        F.RadioButton3.PerformClick()
+    End Sub
+
+    <Fact>
+    Sub LasParticipacionesSumanCien()
+        Dim F As Form1 = Principal()
+        F.DataGridView0.Item(2, 2).Value = 30
+        Disparar(F.DataGridView0, "OnCellEndEdit", New DataGridViewCellEventArgs(2, 2))
+        Assert.Equal("120", F.lblParticipaTotal.Text)
+        Assert.Equal(Color.Red, F.lblParticipaTotal.ForeColor)
+        ' Unticking "Participa" on the selected game leaves it out and shares 100 among the rest.
+        F.DataGridView0.CurrentCell = F.DataGridView0.Item(2, 3)
+        F.chkParticipa.Checked = True
+        Disparar(F.chkParticipa, "OnClick", EventArgs.Empty)
+        Assert.Equal(0.0!, Juego(3).Individuos)
+        Assert.Equal(11.11!, Juego(2).Individuos)
+        Assert.Equal("100", F.lblParticipaTotal.Text)
+        ' With nothing selected, ticking it puts every game back in.
+        F.DataGridView0.ClearSelection()
+        Disparar(F.chkParticipa, "OnClick", EventArgs.Empty)
+        Assert.Equal(10.0!, Juego(3).Individuos)
+        Assert.Equal(Color.Black, F.lblParticipaTotal.ForeColor)
+    End Sub
+
+    <Fact>
+    Sub LaBarraCambiaElOrdenYLosAtributosDelJuego()
+        Dim F As Form1 = Principal()
+        Elegir(F, 1)
+        Dim Fijar = Sub(Col As Integer, Fila As Integer, Valor As Integer)
+                        F.DataGridView0.CurrentCell = F.DataGridView0.Item(Col, Fila)
+                        Disparar(F.DataGridView0, "OnCellClick", New DataGridViewCellEventArgs(Col, Fila))
+                        Disparar(F.hsbAtributosJuego, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, Valor))
+                    End Sub
+        Fijar(4, 2, 3)
+        Assert.Equal(CByte(3), Juego(2).A_igual_B)
+        Assert.Equal(3, F.hsbAtributosJuego.Maximum)
+        Fijar(3, 4, 1)
+        Assert.Equal(CByte(1), Juego(4).Simultaneo)
+        Assert.True(F.RadioButton4.Checked)
+        Fijar(4, 2, 0)
+        Fijar(3, 4, 0)
+        Assert.True(F.RadioButton3.Checked)
     End Sub
 End Class
 

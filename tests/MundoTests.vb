@@ -1,3 +1,5 @@
+Imports System.Reflection
+
 Public Class MundoTests
     <Fact>
     Sub UnMundoNuevoJuegaUnaGeneracion()
@@ -8,6 +10,148 @@ Public Class MundoTests
         Assert.Equal("1", M.lblGeneracion.Text)
         Assert.True(Cuota(1, 0, 0) > 0)
         Assert.Contains(Individuo.Skip(1), Function(i) i.Puntos > 0)
+    End Sub
+
+    <Fact>
+    Sub ElRelojJuegaHastaLaPausa()
+        Dim M As Mundo_2 = Mundo()
+        Dim Antes As Short = Generacion
+        ' Under Mono DoEvents does not return while the 40 ms timer keeps firing, so the press and
+        ' the ticks are raised without it.
+        Dim Izquierdo As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+        Dim Pulsado = Sub() GetType(Button).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M.cmdJugar, {Izquierdo})
+        Dim Tic = GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Pulsado()
+        Assert.True(M.tmrCheca.Enabled)
+        Assert.Equal("||", M.cmdJugar.Text)
+        Tic.Invoke(M.tmrCheca, {EventArgs.Empty})
+        Tic.Invoke(M.tmrCheca, {EventArgs.Empty})
+        Pulsado()
+        Assert.False(M.tmrCheca.Enabled)
+        Assert.Equal(">", M.cmdJugar.Text)
+        Assert.Equal(Antes + 2, Generacion)
+        Assert.Equal(CStr(Generacion), M.lblGeneracion.Text)
+    End Sub
+
+    <Fact>
+    Sub UnMundoNuevoConLasEstrategiasEditadasSegunSuPeso()
+        Dim M As Mundo_2 = Mundo()
+        For k As Integer = 1 To 20
+            Gene(GenePoolBuffer + k).Individuos = If(k = 3 Or k = 7, 50, 0)
+        Next
+        Pulsar(M.cmdNuevoMundo, MouseButtons.Right)
+        Dim Vivos = Individuo.Skip(1).Take(XnYn)
+        Assert.All(Vivos, Sub(i) Assert.Contains(i.EspeciePresente, {3S, 7S}))
+        Assert.Contains(Vivos, Function(i) i.EspeciePresente = 7)
+        ' With no key held every individual is of caste 2.
+        Assert.All(Vivos, Sub(i) Assert.Equal(CByte(2), i.CastaPresente))
+        For k As Integer = 1 To 20
+            Gene(GenePoolBuffer + k).Individuos = 5
+        Next
+        Pulsar(M.cmdNuevoMundo, MouseButtons.Left)
+    End Sub
+
+    <Fact>
+    Sub LosVecindariosYElPatronDeImitacion()
+        Dim M As Mundo_2 = Mundo()
+        Dim Centro As Integer = 5 * Xn + 6
+        M.RadioButton01.PerformClick()
+        Assert.Equal(5, TamanioVecindario)
+        Assert.Equal(5, M.DataGridView9.SelectedCells.Count)
+        Assert.NotEqual(0, Vecindario(Centro, 1, 2, 1))
+        Assert.Equal(0, Vecindario(Centro, 1, 1, 1))
+        Assert.Equal(Centro - Xn, Vecindario(Centro, 1, 2, 0))
+        M.RadioButton03.PerformClick()
+        Assert.Equal(25, TamanioVecindario)
+        Assert.NotEqual(0, Vecindario(Centro, 0, 0, 2))
+        ' A corner taken out of the 5 x 5 pattern is no longer imitated.
+        M.DataGridView9.Rows(0).Cells(0).Selected = False
+        Disparar(M.DataGridView9, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
+        Assert.Equal(0, Vecindario(Centro, 0, 0, 2))
+        Assert.NotEqual(0, Vecindario(Centro, 0, 0, 1))
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Assert.True(Cuota(Generacion, 0, 0) > 0)
+        M.RadioButton02.PerformClick()
+        Assert.Equal(9, TamanioVecindario)
+    End Sub
+
+    <Fact>
+    Sub PintarUnSectorDeUnaClase()
+        Dim M As Mundo_2 = Mundo()
+        Pulsar(M.cmdNuevoMundo, MouseButtons.Left)
+        M.RadioButton13.PerformClick()
+        M.DataGridView7.CurrentCell = M.DataGridView7.Item(1, 3)
+        Disparar(M.DataGridView7, "OnCellClick", New DataGridViewCellEventArgs(1, 3))
+        Assert.Equal(3, CInt(M.DataGridView7.Item(1, 0).Value))
+        ' Every second column of every row.
+        M.hsbStepX.Value = 2
+        Disparar(M.lblStepXY, "OnDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
+        Assert.Equal(CByte(3), Individuo(1).CastaPresente)
+        Assert.Equal(CByte(2), Individuo(2).CastaPresente)
+        Assert.Equal(CByte(3), Individuo(Xn + 3).CastaPresente)
+        M.hsbStepX.Value = 1
+        ' A long press from one cell to another fills the rectangle between them.
+        M.DataGridView7.CurrentCell = M.DataGridView7.Item(1, 11)
+        Disparar(M.DataGridView7, "OnCellClick", New DataGridViewCellEventArgs(1, 11))
+        Dim Raton As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
+        Disparar(M.DataGridView1, "OnCellMouseDown", New DataGridViewCellMouseEventArgs(2, 1, 1, 1, Raton))
+        Threading.Thread.Sleep(600)
+        M.DataGridView1.CurrentCell = M.DataGridView1.Item(4, 2)
+        Disparar(M.DataGridView1, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(4, 2, 1, 1, Raton))
+        Assert.Equal(CByte(11), Individuo(2 * Xn + 5).CastaPresente)
+        Assert.Equal(GeneMorto, CInt(Individuo(Xn + 3).EspeciePresente))
+        Assert.Equal(CByte(2), Individuo(2 * Xn + 6).CastaPresente)
+        ' Caste 2 over the whole map, and a new world gives the dead cells a genome again.
+        M.DataGridView7.CurrentCell = M.DataGridView7.Item(1, 2)
+        Disparar(M.DataGridView7, "OnCellClick", New DataGridViewCellEventArgs(1, 2))
+        Disparar(M.lblStepXY, "OnDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
+        M.RadioButton12.PerformClick()
+        Pulsar(M.cmdNuevoMundo, MouseButtons.Left)
+        Assert.NotEqual(GeneMorto, CInt(Individuo(Xn + 3).EspeciePresente))
+    End Sub
+
+    <Fact>
+    Sub LaFuncionDelUsuarioReevaluaLasJugadas()
+        Dim M As Mundo_2 = Mundo()
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Disparar(M.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(10, 10))
+        Dim Valores = Function() Enumerable.Range(0, M.DataGridView3.RowCount).Select(Function(r) CSng(M.DataGridView3.Item(15, r).Value)).ToArray()
+        M.txtFx1.Text = CStr(MaxFx)
+        M.chkMaximizer1.Checked = True
+        Disparar(M.chkMaximizer1, "OnClick", EventArgs.Empty)
+        Dim Antes() As Single = Valores()
+        ' Ego and Alter to 0 leave pure equity, which rates the plays otherwise.
+        For Each Barra As HScrollBar In {M.hsbEgo1, M.hsbAlter1}
+            Disparar(Barra, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, 0))
+        Next
+        Assert.Equal(CStr(EgoAlter_to_Fx(0, 0)), M.txtFx1.Text)
+        Assert.NotEqual(Antes, Valores())
+    End Sub
+
+    <Fact>
+    Sub MueremLosQueNoLleganAlMinimoYMutanAlgunos()
+        Dim M As Mundo_2 = Mundo()
+        Dim Jugadas = Function(Minimo As Integer) As Single
+                          M.hsbMinimoVivir.Value = Minimo
+                          Disparar(M.hsbMinimoVivir, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, Minimo))
+                          Pulsar(M.cmdNuevoMundo, MouseButtons.Left)
+                          Pulsar(M.cmdJugar, MouseButtons.Right)
+                          Return Cuota(1, 0, 0)
+                      End Function
+        Dim Todas As Single = Jugadas(0)
+        ' A minimum of 10 points a play is above almost every average, so most stop playing early.
+        Assert.True(Jugadas(100) < Todas / 2)
+        Assert.Equal(10.0!, MinimoParaVivir)
+        Jugadas(40)
+        ' With mutations off the list of mutants stays empty; on, it fills.
+        Mutantes(1, 0) = 0
+        M.chkMutaciones.Checked = False
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Assert.Equal(0S, Mutantes(1, 0))
+        M.chkMutaciones.Checked = True
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Assert.InRange(Mutantes(1, 0), 1S, CShort(XnYn))
+        Assert.InRange(Mutantes(1, 1), 0S, 97S)
     End Sub
 
     <Fact>
