@@ -37,6 +37,17 @@ Public Class ArchivoDeEstrategiasTests
         ConArchivo(Ruta, AddressOf E.cmdLoad.PerformClick)
         Assert.Equal(Fx, Gene(GenePoolBuffer + 7).AjenaFx(3))
         Assert.Equal(Nombre, E.DataGridView5.Item(3, 6).Value)
+        ' "Read 0" reads the older layout, without the Racismo lines, and derives Racismo.
+        Dim Viejo As String = Ruta & ".old"
+        Dim Lineas As List(Of String) = IO.File.ReadAllLines(Ruta).ToList()
+        For i As Integer = Lineas.Count - 1 To 0 Step -1
+            If Lineas(i).StartsWith(".Racismo") Then Lineas.RemoveRange(i, 2)
+        Next
+        IO.File.WriteAllLines(Viejo, Lineas)
+        Gene(GenePoolBuffer + 7).Nombre = "x"
+        ConArchivo(Viejo, AddressOf E.cmdRead0.PerformClick)
+        Assert.Equal(Nombre, E.DataGridView5.Item(3, 6).Value)
+        Assert.Equal(Gene(GenePoolBuffer + 7).AjenaGrado(13) / 10 - 1, Gene(GenePoolBuffer + 7).Racismo, 3)
         E.Close()
     End Sub
 End Class
