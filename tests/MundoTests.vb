@@ -80,8 +80,12 @@ Public Class MundoTests
         Dim M As Mundo_2 = Mundo()
         Pulsar(M.cmdNuevoMundo, MouseButtons.Left)
         M.RadioButton13.PerformClick()
-        M.DataGridView7.CurrentCell = M.DataGridView7.Item(1, 3)
-        Disparar(M.DataGridView7, "OnCellClick", New DataGridViewCellEventArgs(1, 3))
+        ' Picks a caste from the list on the right, as a click on its row does.
+        Dim Clase = Sub(n As Integer)
+                        M.DataGridView7.CurrentCell = M.DataGridView7.Item(1, n)
+                        Disparar(M.DataGridView7, "OnCellClick", New DataGridViewCellEventArgs(1, n))
+                    End Sub
+        Clase(3)
         Assert.Equal(3, CInt(M.DataGridView7.Item(1, 0).Value))
         ' Every second column of every row.
         M.hsbStepX.Value = 2
@@ -91,8 +95,7 @@ Public Class MundoTests
         Assert.Equal(CByte(3), Individuo(Xn + 3).CastaPresente)
         M.hsbStepX.Value = 1
         ' A long press from one cell to another fills the rectangle between them.
-        M.DataGridView7.CurrentCell = M.DataGridView7.Item(1, 11)
-        Disparar(M.DataGridView7, "OnCellClick", New DataGridViewCellEventArgs(1, 11))
+        Clase(11)
         Dim Raton As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
         Disparar(M.DataGridView1, "OnCellMouseDown", New DataGridViewCellMouseEventArgs(2, 1, 1, 1, Raton))
         Threading.Thread.Sleep(600)
@@ -102,8 +105,7 @@ Public Class MundoTests
         Assert.Equal(GeneMorto, CInt(Individuo(Xn + 3).EspeciePresente))
         Assert.Equal(CByte(2), Individuo(2 * Xn + 6).CastaPresente)
         ' Caste 2 over the whole map, and a new world gives the dead cells a genome again.
-        M.DataGridView7.CurrentCell = M.DataGridView7.Item(1, 2)
-        Disparar(M.DataGridView7, "OnCellClick", New DataGridViewCellEventArgs(1, 2))
+        Clase(2)
         Disparar(M.lblStepXY, "OnDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
         M.RadioButton12.PerformClick()
         Pulsar(M.cmdNuevoMundo, MouseButtons.Left)
@@ -129,7 +131,7 @@ Public Class MundoTests
     End Sub
 
     <Fact>
-    Sub MueremLosQueNoLleganAlMinimoYMutanAlgunos()
+    Sub MuerenLosQueNoLleganAlMinimoYMutanAlgunos()
         Dim M As Mundo_2 = Mundo()
         Dim Jugadas = Function(Minimo As Integer) As Single
                           M.hsbMinimoVivir.Value = Minimo
