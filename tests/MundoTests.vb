@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class MundoTests
     <Fact>
     Sub UnMundoNuevoJuegaUnaGeneracion()
@@ -19,14 +17,12 @@ Public Class MundoTests
         ' Under Mono DoEvents does not return while the 40 ms timer keeps firing, so the press and
         ' the ticks are raised without it.
         Dim Izquierdo As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
-        Dim Pulsado = Sub() GetType(Button).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M.cmdJugar, {Izquierdo})
-        Dim Tic = GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Pulsado()
+        Disparar(M.cmdJugar, "OnMouseDown", Izquierdo, False)
         Assert.True(M.tmrCheca.Enabled)
         Assert.Equal("||", M.cmdJugar.Text)
-        Tic.Invoke(M.tmrCheca, {EventArgs.Empty})
-        Tic.Invoke(M.tmrCheca, {EventArgs.Empty})
-        Pulsado()
+        Disparar(M.tmrCheca, "OnTick", EventArgs.Empty, False)
+        Disparar(M.tmrCheca, "OnTick", EventArgs.Empty, False)
+        Disparar(M.cmdJugar, "OnMouseDown", Izquierdo, False)
         Assert.False(M.tmrCheca.Enabled)
         Assert.Equal(">", M.cmdJugar.Text)
         Assert.Equal(Antes + 2, Generacion)

@@ -36,11 +36,13 @@ Module Programa
         Disparar(Control, "OnMouseDown", New MouseEventArgs(Boton, 1, 5, 5, 0))
     End Sub
 
-    ' Raises an event of a control through its protected On... method, as a user's action does.
-    Public Sub Disparar(ByVal Control As Control, ByVal Metodo As String, ByVal e As EventArgs)
+    ' Raises an event of a control or timer through its protected On... method, as a user's
+    ' action does, then lets the messages it queued run unless Atender is False.
+    Public Sub Disparar(ByVal Control As Object, ByVal Metodo As String, ByVal e As EventArgs, _
+            Optional ByVal Atender As Boolean = True)
         Control.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, _
             New Type() {e.GetType()}, Nothing).Invoke(Control, New Object() {e})
-        Application.DoEvents()
+        If Atender Then Application.DoEvents()
     End Sub
 End Module
 
