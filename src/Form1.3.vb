@@ -280,9 +280,7 @@ Partial Public Class Form1
         Dim DataGridNx As DataGridView
         For gam As Byte = 1 To 4
             DataGridNx = CType(Me.Controls("DataGridView" & CStr(gam)), DataGridView)
-            ' DoubleBuffered is a protected property, so it can only be set from here through
-            ' reflection.
-            DataGridNx.GetType.InvokeMember("DoubleBuffered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.SetProperty, Nothing, DataGridNx, New Object() {True})
+            Rutinas_Inicio.EnableDoubleBuffered(DataGridNx)
 
             With DataGridNx
                 ' There are five payoff column pairs plus column 10 for the row aims, and five
