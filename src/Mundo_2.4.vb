@@ -326,6 +326,8 @@ Partial Public Class Mundo_2
         Cabeza.Columns(0).HeaderCell.Style.BackColor = Gene(Individuo(JugadorCentral).EspeciePasada).ColorinFondo
         Cabeza.Columns(0).HeaderCell.Style.ForeColor = Gene(Individuo(JugadorCentral).EspeciePasada).ColorinFuente
         Cabeza.Columns(0).HeaderCell.Style.Font = MiBold8
+        ' Mono does not repaint a header whose text or style alone changes.
+        Cabeza.Invalidate()
 
         Tabla.RowCount = 0
         Ultimo = Historial(JugadorCentral, 0, 0)
