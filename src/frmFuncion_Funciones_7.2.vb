@@ -438,8 +438,11 @@ Partial Public Class frmFuncion_Funciones_7
         ' Selection is moved to row 1 because SeleccionaCalculaSegmentos and cmdFxAleatorias act
         ' on the Fx cells selected there.
         If RowIndex <> 1 Then
-            sender.Item(ColumnIndex, RowIndex).Selected = False
-            sender.Item(ColumnIndex, 1).Selected = True
+            ' Mono selects the clicked cell after CellClick, so the move waits until the click is done.
+            sender.BeginInvoke(New MethodInvoker(Sub()
+                                                     sender.Item(ColumnIndex, RowIndex).Selected = False
+                                                     sender.Item(ColumnIndex, 1).Selected = True
+                                                 End Sub))
         End If
 
     End Sub

@@ -2,9 +2,9 @@ Partial Public Class frmFuncion_Funciones_7
     Inherits System.Windows.Forms.Form
 
     Private Sub hsbJugador0_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles hsbJugador0.Scroll
-        ' Only a scroll event whose new and old values match goes on to load the individual's
-        ' genome.
-        If e.NewValue <> e.OldValue Then Exit Sub
+        ' Only a scroll event whose new and old values match, as at the end of a scroll, goes on
+        ' to load the individual's genome. Mono gives every event OldValue -1, so EndScroll passes.
+        If e.NewValue <> e.OldValue And e.Type <> ScrollEventType.EndScroll Then Exit Sub
         CargarGenoma(e.NewValue, Individuo(e.NewValue).EspeciePasada)
 
         Testito = Testito + 1 : lblDebug1.Text = Testito

@@ -50,7 +50,8 @@ Partial Public Class frmFuncion_Funciones_7
     ' FUNCION ACTUAL
     e = New DataGridViewCellEventArgs(0, 1)
     ' Selecting the cell does not raise CellClick, so the handler is called directly. The event
-    ' args point at column 0, row 1, the same cell that is selected.
+    ' args point at column 0, row 1, the only cell that is selected.
+    DataGridView1.ClearSelection()
     DataGridView1.Rows(1).Cells(0).Selected = True
 
     DataGridView_CellClick(DataGridView1, e)
@@ -231,6 +232,7 @@ Partial Public Class frmFuncion_Funciones_7
     For c As Byte = 0 To 5
       DataGridView5.Columns(c).Width = Anchos(c)
       DataGridView5.Columns(c).HeaderText = Cabeceras(c)
+      DataGridView5.Columns(c).SortMode = DataGridViewColumnSortMode.NotSortable
     Next
     For J As Short = 1 To 20
       DataGridView5.Item(0, J - 1).Value = "<"
@@ -250,6 +252,8 @@ Partial Public Class frmFuncion_Funciones_7
     dgvMargenes.RowCount = 18
     dgvMargenes.Columns(0).HeaderText = "Min"
     dgvMargenes.Columns(1).HeaderText = "Max"
+    dgvMargenes.Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
+    dgvMargenes.Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
     For r As Integer = 0 To 17
       dgvMargenes.Rows(r).HeaderCell.Value = CStr(r + 1)
       dgvMargenes.Item(0, r).Value = Margen(r + 1).InferiorActual / Margen(r + 1).Escala
@@ -263,6 +267,7 @@ Partial Public Class frmFuncion_Funciones_7
     For c As Byte = 0 To 5
       DataGridView6.Columns(c).HeaderText = Cabeceras(c)
       DataGridView6.Columns(c).Width = 53
+      DataGridView6.Columns(c).SortMode = DataGridViewColumnSortMode.NotSortable
     Next
     For con As Integer = 1 To 100
       Dim Jugador As Short = Mutantes(con, 0)

@@ -22,6 +22,21 @@ Public Class EditorTests
         End If
         E.Close()
     End Sub
+
+    <Fact>
+    Sub LaBarraDelJugadorCargaSuGenomaAlTerminar()
+        Dim E As frmFuncion_Funciones_7 = Editor()
+        Dim Fx = Function(j As Short) Gene(Individuo(j).EspeciePasada).PropiaFx(0)
+        Dim Otro As Short = 2
+        While Fx(Otro) = Fx(1) : Otro += 1 : End While
+        ' Under Mono every scroll event, the end of a scroll included, comes with OldValue -1.
+        For Each Jugador As Short In {1S, Otro}
+            Disparar(E.hsbJugador0, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, -1, Jugador))
+            Assert.Equal(CStr(Jugador), E.txtJugador.Text)
+            Assert.Equal(CStr(Fx(Jugador)), E.txtFx1.Text)
+        Next
+        E.Close()
+    End Sub
 End Class
 
 Public Class ArchivoDeEstrategiasTests
