@@ -225,6 +225,7 @@ Ix:
                 ' 30, 0 and 70, a draw of 45 passes 30 and lands on the third entry.
                 RandNumber = Rnd() * 100
                 SumaProba = 0
+                NewSpi = -1
 
 
                 For p = (GenePoolBuffer + 1) To GenePoolBuffer + 20
@@ -329,12 +330,12 @@ Hy:
 
                 Especie = Int(Rnd() * Llega) + 1
 
-                ' Only species with a nonzero count are picked, so a decrement never takes a count
-                ' below zero.
+                ' A decrement picks only species with a nonzero count, so no count goes below
+                ' zero; an increment takes any species, even when every share rounded to zero.
                 Do
                     Especie += 1
                     If Especie > Llega Then Especie = 1
-                Loop While Gene(Especie).Individuos = 0
+                Loop While Gene(Especie).Individuos = 0 And Diferencia < 0
 
                 Gene(Especie).Individuos += Diferencia / Math.Abs(Diferencia)
 
@@ -595,7 +596,6 @@ Hy:
 
 
         Next
-        Stop
         If MaxCoord > 0 Then
 
             ' Slots 0..MaxCoord are rebuilt on a straight line, so the curve rises to its peak.

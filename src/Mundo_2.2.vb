@@ -387,7 +387,8 @@ Partial Public Class Mundo_2
             RemoveHandler DataGridView2.CellMouseEnter, AddressOf DataGridView2_CellMouseEnter
             InfoCompleta = chkInfoCompleta.Checked
             JugarAutomaticamente()
-            AddHandler DataGridView2.CellMouseEnter, AddressOf DataGridView2_CellMouseEnter
+            ' While the timer runs the handler stays detached; the pause attaches it again.
+            If Not tmrCheca.Enabled Then AddHandler DataGridView2.CellMouseEnter, AddressOf DataGridView2_CellMouseEnter
         Else
             If tmrCheca.Enabled Then
                 cmdJugar.Text = ">"

@@ -404,10 +404,12 @@ siguienteIteracion:
                     If DataGridView1(SeleccionX, SeleccionY).Selected Then
                         PrimeraCeldaX = SeleccionX
                         PrimeraCeldaY = SeleccionY
-                        a = 1
                     End If
-                Else
-                    If DataGridView1(SeleccionX, SeleccionY).Selected Then a += 1
+                End If
+                ' Only selected cells, the first included, are counted and checked, so one
+                ' selected cell is a sector of its own.
+                If DataGridView1(SeleccionX, SeleccionY).Selected Then
+                    a += 1
                     If a = DataGridView1.SelectedCells.Count Then
                         UltimaCeldaX = SeleccionX
                         UltimaCeldaY = SeleccionY

@@ -273,7 +273,8 @@ Partial Public Class Mundo_2
                 Especie = Individuo(Vecino).EspeciePasada
                 With DataGridView2(Col, Fila * 2 + 1)
                     Divisor = 1
-                    If chkDivideJugadas.Checked Then Divisor = Historial(Vecino, 0, 0)
+                    ' A neighbour that has not played yet keeps its points whole, as in the rules.
+                    If chkDivideJugadas.Checked And Historial(Vecino, 0, 0) <> 0 Then Divisor = Historial(Vecino, 0, 0)
                     .Value = Math.Round(Individuo(Vecino).Puntos / MultiPor / Divisor, 2)
                     .Style.BackColor = Gene(Especie).ColorinFondo
                     .Style.ForeColor = Gene(Especie).ColorinFuente

@@ -411,6 +411,13 @@ Module Reproduccion
             Next ChangoChancho
 
             GenoType.Individuo(Persona).Padre = PadreX
+            ' An empty roulette leaves PadreX at 0, and the individual is left as GeneMorto, as in
+            ' the other rules.
+            If PadreX = 0 Then
+                GenoType.Individuo(Persona).EspecieAntesDeMutar = GenoType.GeneMorto
+                GenoType.Individuo(Persona).EspeciePresente = GenoType.GeneMorto
+                Continue For
+            End If
             GenoType.Individuo(Persona).EspecieAntesDeMutar = GenoType.Individuo(PadreX).EspeciePasada
             GenoType.Individuo(Persona).EspeciePresente = GenoType.Individuo(PadreX).EspeciePasada
             'CastaPresente

@@ -189,6 +189,12 @@ Public Class MundoTests
         B.txtJugador.Text = "100"
         Disparar(B.txtJugador, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.Equal("100", M.DataGridView4.Columns(0).HeaderText)
+        ' An empty box, a word or a number off the map is not searched.
+        For Each Texto As String In {"", "abc", CStr(XnYn + 1)}
+            B.txtJugador.Text = Texto
+            Disparar(B.txtJugador, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.Equal("100", M.DataGridView4.Columns(0).HeaderText)
+        Next
         B.Close()
     End Sub
 End Class
