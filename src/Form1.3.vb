@@ -336,8 +336,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ComprobarFxControl()
-        ' An empty box returns early so that CDbl is never given an empty string.
-        If txtFx5.Text = "" Then Exit Sub
+        ' An empty box, or one with text that is no number, returns early so that CDbl is never
+        ' given it.
+        If Not IsNumeric(txtFx5.Text) Then Exit Sub
         Label10.Text = "Some player's evaluation"
         Label10.ForeColor = Color.Black
         ' The label turns red only when the box matches the stored FxControl.
@@ -363,6 +364,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdWriteFxControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWriteFxControl.Click
+        ' Text that is no Fx from 1 to 462, which leaving the box marks red, is not written.
+        If Not IsNumeric(txtFx5.Text) OrElse txtFx5.Text < 1 OrElse txtFx5.Text > 462 Then Exit Sub
         ' The stored grade is kept scaled by ten, like the grades passed to BuscarEquilibrios.
         FxControl = CShort(txtFx5.Text)
         MaxControl = CByte(-CInt(chkMaximizer5.Checked) And 1)

@@ -184,14 +184,14 @@ Module PromediosSorete
         HistorialVectores(Evaluador, 0).TrasRacismo = aboti
         If My.Forms.Mundo_2.chkAzarMirando.Checked Then
             If NumDeQuien = 0 Then
-                If Resolucion < Gene(Especie).Trigger(0) Then
-                    If Resolucion >= Gene(Especie).Trigger(1) Then
-                        aboti = CLng(Int(Rnd() * 11)) Or 512
-                        ' The random value replaces the judgement, so neither racism nor trembling
-                        ' is applied on top of it.
-                        AjustarATipoPredicado = False
-                        RacismoAjustado = False
-                    End If
+                ' A judgement outside the trigger band, below Trigger(0) or from Trigger(1) up, is
+                ' replaced by a random one.
+                If Resolucion < Gene(Especie).Trigger(0) Or Resolucion >= Gene(Especie).Trigger(1) Then
+                    aboti = CLng(Int(Rnd() * 11)) Or 512
+                    ' The random value replaces the judgement, so neither racism nor trembling
+                    ' is applied on top of it.
+                    AjustarATipoPredicado = False
+                    RacismoAjustado = False
                 End If
             End If
         End If

@@ -226,9 +226,9 @@ Module Module2
 
         sender.ForeColor = Color.Black
 
-        ' Fx must be between 1 and 462. Out-of-range input is only coloured red, and the linked
+        ' Fx must be a number between 1 and 462. Other input is only coloured red, and the linked
         ' controls keep their old values.
-        If sender.Text < 1 Or sender.Text > 462 Then
+        If Not IsNumeric(sender.Text) OrElse sender.Text < 1 OrElse sender.Text > 462 Then
             sender.ForeColor = Color.Red
         Else
             Fx_Controles(sender)

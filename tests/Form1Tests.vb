@@ -116,6 +116,15 @@ Public Class Form1Tests
         F.cmdReadFxControl.PerformClick()
         Assert.Equal("50", F.txtFx5.Text)
         Assert.Equal("User's evaluation", F.Label10.Text)
+        ' Text that is no function is marked red on leaving the box and is not written.
+        For Each Texto As String In {"", "5a", "500"}
+            F.txtFx5.Text = Texto
+            F.txtFx5.Modified = True
+            Disparar(F.txtFx5, "OnLeave", EventArgs.Empty)
+            Assert.Equal(Color.Red, F.txtFx5.ForeColor)
+            F.cmdWriteFxControl.PerformClick()
+            Assert.Equal(50S, FxControl)
+        Next
         F.txtFx5.Text = CStr(Antes)
         F.cmdWriteFxControl.PerformClick()
     End Sub

@@ -170,6 +170,26 @@ Public Class MundoTests
     End Sub
 
     <Fact>
+    Sub ElAzarCondicionadoCambiaLosJuiciosFueraDeLaBanda()
+        Dim M As Mundo_2 = Mundo()
+        Pulsar(M.cmdJugar, MouseButtons.Right)
+        Dim Evaluador As Short = 1
+        While Gene(Individuo(Evaluador).EspeciePasada).TipoBusqueda(0) = 0 : Evaluador += 1 : End While
+        Dim Estrategia As Especie = Gene(Individuo(Evaluador).EspeciePasada)
+        Dim Antes() As Single = CType(Estrategia.Trigger.Clone(), Single())
+        M.chkAzarMirando.Checked = True
+        ' Every judgement lies from 0 to 1.2: below the band 2 to 3 it is drawn at random (512),
+        ' inside the band 0 to 2 it stays.
+        For Each Banda As Single() In {New Single() {2, 3}, New Single() {0, 2}}
+            Estrategia.Trigger = Banda
+            Promedios(Evaluador, Evaluador + 1S)
+            Assert.Equal(Banda(0) = 2, (HistorialVectores(Evaluador, 0).TrasTembleque And 512) <> 0)
+        Next
+        Estrategia.Trigger = Antes
+        M.chkAzarMirando.Checked = False
+    End Sub
+
+    <Fact>
     Sub LasTresReglasDeTransicionJueganUnaGeneracion()
         Dim M As Mundo_2 = Mundo()
         For Each Regla As RadioButton In {M.RadioButton10, M.RadioButton11, M.RadioButton09}
