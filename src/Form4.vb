@@ -18,12 +18,16 @@ Public Class Form4
     End Sub
 
     Private Sub Form4_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+        ' The world may have moved on since the last drawing, so its curves are cleared first.
+        Dim g As Graphics = Graphics.FromImage(bitmap1)
+        g.Clear(ColorFondo)
+        g.Dispose()
         RedibujarTodo("BitmapBarras")
     End Sub
 
     Private Sub RedibujarTodo(ByVal Pintados As String)
         ' Curves are drawn over whatever bitmap1 holds, so callers clear it first when the
-        ' selection changes.
+        ' selection or the world changes.
         If Pintados.Contains("Bitmap") Then
             DibujarEjes()
             If chkSelector(0).Checked = True Then RegistroCoopCastas()
@@ -142,6 +146,7 @@ Public Class Form4
             g.DrawLine(Pen0, ref, 0, ref, 500)
             ref += 100
         Loop Until ref > 1000
+        g.Dispose() : Pen1.Dispose() : Pen0.Dispose()
     End Sub
 
     Private Sub RegistroCoopCastas()
@@ -178,6 +183,7 @@ Public Class Form4
         Next i
         ' The X axis is drawn again so curves lying at 0 do not hide it.
         g.DrawLine(PenEjes, -15, 0, 1000, 0)
+        g.Dispose() : Pen2.Dispose()
     End Sub
 
     Private Sub RegistroExitoEspecies()
@@ -223,6 +229,7 @@ Public Class Form4
             End If
         Next i
         g.DrawLine(PenEjes, -15, 0, 1000, 0)
+        g.Dispose() : Pen2.Dispose()
         PictureBox1.Image = bitmap1
     End Sub
 
@@ -254,17 +261,22 @@ Public Class Form4
         Dim X0 As Short = MyBase.Location.X + 70
         Dim Pen0 As New Pen(Color.Gray, 1)
         g.DrawLine(Pen0, Cursor.Position.X - X0, 0, Cursor.Position.X - X0, 500)
+        g.Dispose() : Pen0.Dispose()
+        ' The copy of an earlier click is shown no longer.
+        If PictureBox1.Image IsNot bitmap1 Then PictureBox1.Image.Dispose()
         PictureBox1.Image = bitmap2
     End Sub
 
     Private Sub chkCasta_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim g As Graphics = Graphics.FromImage(bitmap1)
         g.Clear(ColorFondo)
+        g.Dispose()
         RedibujarTodo("Bitmap")
     End Sub
     Private Sub chkEspecie_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim g As Graphics = Graphics.FromImage(bitmap1)
         g.Clear(ColorFondo)
+        g.Dispose()
         RedibujarTodo("Bitmap")
     End Sub
 
@@ -292,6 +304,7 @@ Public Class Form4
                     lblBarra(i).Visible = chkSelector(2).Checked
                 Next
         End Select
+        g.Dispose()
     End Sub
 
     Private Sub btnSavePicture_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSavePicture.Click
@@ -302,9 +315,7 @@ Public Class Form4
         ' An empty name means the dialog was cancelled.
         If dialog.FileName = "" Then Exit Sub
         Dim bitMapSave As Bitmap = PictureBox1.Image
-        bitMapSave.Save(dialog.FileName, Imaging.ImageFormat.Bmp)
         bitMapSave.Save(dialog.FileName, Imaging.ImageFormat.Jpeg)
-        bitMapSave.Save(dialog.FileName, Imaging.ImageFormat.Gif)
     End Sub
 
 End Class

@@ -21,6 +21,21 @@ Public Class GraficoTests
         Using Imagen As Image = Image.FromFile(Ruta)
             Assert.Equal(G.PictureBox1.Image.Width, Imagen.Width)
         End Using
+        ' Back on the chart after a new world, only that world's curves are drawn, as two clicks
+        ' on a caste's box draw them afresh.
+        Dim Casta2 As CheckBox = Casillas(4)
+        Disparar(Casta2, "OnClick", EventArgs.Empty)
+        For Each Jugadas As Integer In {2, 1}
+            Pulsar(M.cmdNuevoMundo, MouseButtons.Left)
+            For j As Integer = 1 To Jugadas
+                Pulsar(M.cmdJugar, MouseButtons.Right)
+            Next
+            Disparar(G, "OnActivated", EventArgs.Empty)
+        Next
+        Dim Reactivado As Bitmap = CType(G.PictureBox1.Image.Clone(), Bitmap)
+        Disparar(Casta2, "OnClick", EventArgs.Empty)
+        Disparar(Casta2, "OnClick", EventArgs.Empty)
+        Assert.False(Distintos(Reactivado, CType(G.PictureBox1.Image, Bitmap)))
         G.Close()
     End Sub
 
