@@ -80,8 +80,8 @@ Module Module2
 
         ElseIf Replace(sender.Name, Indice, "") = "hsbRacismo" Then
             Dim Cajeta As TextBox = sender.Parent.Controls("txtRacismo" & Indice)
-            ' Value / 10 − 1, so a bar at 15 shows 0.5.
-            Cajeta.Text = CStr(sender.Value / 10 - 1)
+            ' NewValue / 10 − 1, so a bar moved to 15 shows 0.5.
+            Cajeta.Text = CStr(e.NewValue / 10 - 1)
 
         ElseIf Replace(sender.Name, Indice, "") = "hsbGrado" Then
             Dim Cajeta As TextBox = sender.Parent.Controls("txtGrado" & Indice)

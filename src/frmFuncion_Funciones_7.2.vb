@@ -256,6 +256,7 @@ Partial Public Class frmFuncion_Funciones_7
                 g(j).DrawLine(penVerticales2, 275, 0, 275, 200)
             End If
         Next i
+        PenEscritaBorde.Dispose() : penVerticales.Dispose() : penVerticales1.Dispose() : penVerticales2.Dispose()
     End Sub
 
 
@@ -340,7 +341,9 @@ Partial Public Class frmFuncion_Funciones_7
         PtoA.Y = 0
         PtoB.X = 50
         PtoB.Y = 50
-        DataGridView1.CreateGraphics.DrawLine(Pens.Black, PtoA, PtoB)
+        Using Lienzo As Graphics = DataGridView1.CreateGraphics
+            Lienzo.DrawLine(Pens.Black, PtoA, PtoB)
+        End Using
 
     End Sub
 
@@ -495,8 +498,9 @@ Partial Public Class frmFuncion_Funciones_7
 
 
     Private Sub MarcaTipoBusquedaValidos()
-        Dim fuenteNormal As New Font("Microsoft Sans Serif", 8.25, FontStyle.Regular)
-        Dim fuenteInvalida As New Font("Microsoft Sans Serif", 8.25, FontStyle.Italic)
+        ' Static, so the two fonts are made once and not again at each scroll.
+        Static fuenteNormal As New Font("Microsoft Sans Serif", 8.25, FontStyle.Regular)
+        Static fuenteInvalida As New Font("Microsoft Sans Serif", 8.25, FontStyle.Italic)
 
         txtTipoBusqueda0.Font = fuenteNormal
         txtTipoBusqueda1.Font = fuenteNormal
