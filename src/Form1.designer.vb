@@ -83,4 +83,60 @@ Partial Class Form1
     Friend WithEvents hsbEgo6 As System.Windows.Forms.HScrollBar
     Friend WithEvents hsbAlter5 As System.Windows.Forms.HScrollBar
 
+
+    Friend WithEvents hsbAlter6 As System.Windows.Forms.HScrollBar
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents DataGridView0 As System.Windows.Forms.DataGridView
+    Friend WithEvents Numero As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Nombre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Frecuencia As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Simultaneo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents A_igual_B As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents A_diferente_B As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents lblEquilibrios1 As System.Windows.Forms.Label
+    Friend WithEvents lblEquilibrios2 As System.Windows.Forms.Label
+    Friend WithEvents chkPayOffDominant1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPayOffDominant2 As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridView3 As System.Windows.Forms.DataGridView
+    Friend WithEvents cmdSeleccionar As System.Windows.Forms.Button
+    Friend WithEvents DataGridView4 As System.Windows.Forms.DataGridView
+    Friend WithEvents chkEvalPrimerMov As System.Windows.Forms.CheckBox
+    Friend WithEvents lblValoracionF As System.Windows.Forms.Label
+    Friend WithEvents lblValoracionC As System.Windows.Forms.Label
+    Friend WithEvents lblDebug As System.Windows.Forms.Label
+    Friend WithEvents hsbAtributosJuego As System.Windows.Forms.HScrollBar
+    Friend WithEvents chkParticipa As System.Windows.Forms.CheckBox
+    Friend WithEvents lblParticipaTotal As System.Windows.Forms.Label
+    Friend WithEvents lblJuego0 As System.Windows.Forms.Label
+    Friend WithEvents cmdReadFxControl As System.Windows.Forms.Button
+    Friend WithEvents cmdWriteFxControl As System.Windows.Forms.Button
+    Friend WithEvents chkLinkedGame As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmdSaveGames As System.Windows.Forms.Button
+    Friend WithEvents chkMaterialCarOrd As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTransparencia As System.Windows.Forms.CheckBox
+    Friend WithEvents lblDebugLeave As System.Windows.Forms.Label
+    Friend WithEvents lblDebugEndEdit As System.Windows.Forms.Label
+    Friend WithEvents lblJuego0_2 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents hsbAsignarJuego As System.Windows.Forms.HScrollBar
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents cmdAsignarJuego As System.Windows.Forms.Button
+    Friend WithEvents chkSoloPrimeraDeon As System.Windows.Forms.CheckBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lblMetodo1 As System.Windows.Forms.Label
+    Friend WithEvents lblMetodo2 As System.Windows.Forms.Label
+    Friend WithEvents cmdLoadGames As System.Windows.Forms.Button
 End Class
