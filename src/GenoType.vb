@@ -546,7 +546,7 @@ Hy:
 
             Dim Neg As Integer = 0
             ' The sign always follows EgoX, whatever iMoves feeds into Ego.
-            If EgoX(Fx) < 0 Then Neg = 231
+            If EgoX(Fx) < 0 Then Neg = MaxFx
             Atributo(Fx) = EgoAlter_to_Fx(Math.Abs(Ego), Math.Abs(Alter)) + Neg
 
 
@@ -571,7 +571,7 @@ Hy:
             Neg = 1
             ' Codes above 231 are read as negative. The encoding below adds 231 for a negative
             ' EgoX.
-            If Fc > 231 Then Neg = -1
+            If Fc > MaxFx Then Neg = -1
             EgoX(Fx) = Fx_to_EgoAlter(Fc, 0) * Neg
             ' The comparison is strict, so on ties the earliest slot and coordinate keep the peak.
             If EgoX(Fx) > d Then
@@ -612,7 +612,7 @@ Hy:
                 Neg = 0
                 If EgoX(Fxx) < 0 Then Neg = 1
 
-                Fc = EgoAlter_to_Fx(Math.Abs(EgoX(Fxx)) * 20, Math.Abs(EgoY(Fxx)) * 20) + (Neg * 231)
+                Fc = EgoAlter_to_Fx(Math.Abs(EgoX(Fxx)) * 20, Math.Abs(EgoY(Fxx)) * 20) + (Neg * MaxFx)
                 Gene(Especie).PropiaFx(Fxx) = Fc
             Next
         End If
@@ -629,7 +629,7 @@ Hy:
                 Neg = 0
                 If EgoX(Fxx) < 0 Then Neg = 1
 
-                Fc = EgoAlter_to_Fx(Math.Abs(EgoX(Fxx)) * 20, Math.Abs(EgoY(Fxx)) * 20) + (Neg * 231)
+                Fc = EgoAlter_to_Fx(Math.Abs(EgoX(Fxx)) * 20, Math.Abs(EgoY(Fxx)) * 20) + (Neg * MaxFx)
                 Gene(Especie).PropiaFx(Fxx) = Fc
             Next
         End If

@@ -21,7 +21,7 @@ Module Margenes_Genes_22_9
 
         'Intervalo coordenada X
         Margen(1).Minimo = 1
-        Margen(1).Maximo = 231
+        Margen(1).Maximo = MaxFx
         ' Draws use InferiorActual/SuperiorActual, not Minimo/Maximo. Both start at the full
         ' range.
         Margen(1).InferiorActual = Margen(1).Minimo
@@ -58,7 +58,7 @@ Module Margenes_Genes_22_9
         'Intervalo coordenada origen X
 
         Margen(5).Minimo = 1
-        Margen(5).Maximo = 231
+        Margen(5).Maximo = MaxFx
         Margen(5).InferiorActual = Margen(5).Minimo
         Margen(5).SuperiorActual = Margen(5).Maximo
 
@@ -196,7 +196,7 @@ Module Margenes_Genes_22_9
                 'el indice tiene dos enteros. El primero es en realidad el grande y el
                 'el segundo es el flo . Es un truco para ganar potencia del azar.
 
-                PropiedadEntreMargenes = grande + 231 * (1 - flo)
+                PropiedadEntreMargenes = grande + MaxFx * (1 - flo)
             ElseIf TipoAzar = 2 Then
 
                 If ValorActual = 100 Then

@@ -318,7 +318,7 @@ Module Module1
 
         ' Runs exactly twice, for Fx and Fx + 231. The parameter itself is the loop variable, so
         ' Fx = 0 fills slices 0 and 231.
-        For Fx = Fx To Fx + 231 Step 231
+        For Fx = Fx To Fx + MaxFx Step MaxFx
             N = 0
             For A = 0 To Juego(j).Filas
                 ' Ranks lie in 0..1, so -1 lets the first column always set the row's best.

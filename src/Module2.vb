@@ -116,7 +116,7 @@ Module Module2
             Else
                 ' The sign is stored as an offset. Fx values 1 to 231 mean "+" and 232 to 462 mean
                 ' "-", so a "-" strategy gets 231 added to the base value.
-                If Signito.Text = "-" Then Suplemento = 231
+                If Signito.Text = "-" Then Suplemento = MaxFx
                 CajaFx.ForeColor = Color.Black
                 ' Shares from 0 to 1 are scaled to steps of 0 to 20. For example, Ego 0.35 is
                 ' passed as 7.
@@ -183,7 +183,7 @@ Module Module2
 
         Signito.Text = "+"
         ' This must match the 231 offset used when building Fx from the scroll bars.
-        If CajetaFx.Text > 231 Then Signito.Text = "-"
+        If CajetaFx.Text > MaxFx Then Signito.Text = "-"
 
         If CajetaFx.Parent.Name = "Form1" Then
             Dim TipoCjetaFx As Byte = 2 - Indice Mod 2
@@ -264,11 +264,11 @@ Module Module2
         Dim CajaFx As TextBox = sender.Parent.Controls("txtFx" & Indice)
         Dim Valor As Int16 = CDec(CajaFx.Text)
 
-        If sender.Text = "+" Then Valor += 231 Else Valor -= 231
+        If sender.Text = "+" Then Valor += MaxFx Else Valor -= MaxFx
 
         ' Adding or subtracting 231 flips the sign half. Fx_Controles then sets the label again
         ' from the new value.
-        If sender.Text = "+" Then CajaFx.Text += 231 Else CajaFx.Text -= 231
+        If sender.Text = "+" Then CajaFx.Text += MaxFx Else CajaFx.Text -= MaxFx
 
         Fx_Controles(CajaFx)
 

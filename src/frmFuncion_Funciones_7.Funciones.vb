@@ -164,7 +164,7 @@ Partial Public Class frmFuncion_Funciones_7
                     Fx = EgoAlter_to_Fx(Ego * 20, Alter * 20) + OffSet
 
                     Coluna.Item(iuna, 1).Value = Fx
-                    If Fx > 231 Then
+                    If Fx > MaxFx Then
                         Coluna.Item(iuna, 0).Value = "-"
                     Else
                         Coluna.Item(iuna, 0).Value = "+"
@@ -275,7 +275,7 @@ Partial Public Class frmFuncion_Funciones_7
 
         cc = 1
         ' Negative functions are mirrored about the y = 100 axis.
-        If Fx > 231 Then cc = -1         '(Offset = 25 para Funciones lineales)
+        If Fx > MaxFx Then cc = -1         '(Offset = 25 para Funciones lineales)
 
         X = X * EscalaX
         zz = 2 * cc
@@ -314,7 +314,7 @@ Partial Public Class frmFuncion_Funciones_7
                     Fx = CInt(Int(Rnd() * 462) + 1)
 
                     Coluna.Item(iuna, 1).Value = Fx
-                    If Fx > 231 Then
+                    If Fx > MaxFx Then
                         Coluna.Item(iuna, 0).Value = "-"
                     Else
                         Coluna.Item(iuna, 0).Value = "+"

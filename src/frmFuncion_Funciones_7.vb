@@ -81,7 +81,7 @@ Partial Public Class frmFuncion_Funciones_7
             .Rows(1).Cells(j).Value = v
             ' Row 0 shows the sign, row 1 the raw value and row 2 the grade. Values above 231 are
             ' marked "-", and 231 or below "+".
-            If v > 231 Then
+            If v > MaxFx Then
               .Rows(0).Cells(j).Value = "-"
             Else
               .Rows(0).Cells(j).Value = "+"
@@ -98,7 +98,7 @@ Partial Public Class frmFuncion_Funciones_7
             ' Ajena Fx
             v = Gene(0).AjenaFx(j)
             .Rows(1).Cells(j).Value = v
-            If v > 231 Then
+            If v > MaxFx Then
               .Rows(0).Cells(j).Value = "-"
             Else
               .Rows(0).Cells(j).Value = "+"
