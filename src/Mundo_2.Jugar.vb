@@ -36,7 +36,7 @@ Partial Public Class Mundo_2
         Dim ValorJ2 As Single
         Dim CastaCasitaJ1 As Byte
         Dim CastaCasitaJ2 As Byte
-        Dim ParticleA_Gnrico As Single
+        Dim Resto As Single
         Dim Recurso As Long
 
         start_time = Now
@@ -106,8 +106,8 @@ Partial Public Class Mundo_2
                             ' MinimoParaVivir points per play, or it is marked dead and the pair
                             ' is skipped. For example, 12 points over 6 plays gives 2, which fails
                             ' a minimum of 2.5. A count of 0 is exempt.
-                            ParticleA_Gnrico = Historial(col, 0, 0) Mod CadaXjugadas
-                            If ParticleA_Gnrico = 0 Then
+                            Resto = Historial(col, 0, 0) Mod CadaXjugadas
+                            If Resto = 0 Then
                                 If Historial(col, 0, 0) <> 0 Then
                                     If Individuo(col).Puntos / Historial(col, 0, 0) < MinimoParaVivir Then
                                         Individuo(col).EspeciePresente = GeneMorto
@@ -115,8 +115,8 @@ Partial Public Class Mundo_2
                                     End If
                                 End If
                             End If
-                            ParticleA_Gnrico = Historial(Jugador2, 0, 0) Mod CadaXjugadas
-                            If ParticleA_Gnrico = 0 Then
+                            Resto = Historial(Jugador2, 0, 0) Mod CadaXjugadas
+                            If Resto = 0 Then
                                 If Historial(Jugador2, 0, 0) <> 0 Then
                                     If Individuo(Jugador2).Puntos / Historial(Jugador2, 0, 0) < MinimoParaVivir Then
                                         Individuo(Jugador2).EspeciePresente = GeneMorto
