@@ -226,10 +226,12 @@ Module Module2
 
         sender.ForeColor = Color.Black
 
-        ' Fx must be a number between 1 and 462. Other input is only coloured red, and the linked
-        ' controls keep their old values.
+        ' Fx must be a number between 1 and 462. Other input is coloured red, the linked controls
+        ' keep their old values, and the box takes back the Fx that they show.
         If Not IsNumeric(sender.Text) OrElse sender.Text < 1 OrElse sender.Text > 462 Then
             sender.ForeColor = Color.Red
+            sender.Text = EgoAlter_to_Fx(sender.Parent.Controls("txtEgo" & i).Text * 20, sender.Parent.Controls("txtAlter" & i).Text * 20)
+            If sender.Parent.Controls("lblSigno" & i).Text = "-" Then sender.Text += MaxFx
         Else
             Fx_Controles(sender)
 

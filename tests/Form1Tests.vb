@@ -125,6 +125,10 @@ Public Class Form1Tests
             F.cmdWriteFxControl.PerformClick()
             Assert.Equal(50S, FxControl)
         Next
+        ' The box takes back the function its bars show, and choosing a game goes on with it.
+        Assert.Equal("50", F.txtFx5.Text)
+        Disparar(F.DataGridView0, "OnCellClick", New DataGridViewCellEventArgs(1, 2))
+        Assert.Equal("Stag hunt", F.lblJuego0.Text)
         F.txtFx5.Text = CStr(Antes)
         F.cmdWriteFxControl.PerformClick()
     End Sub

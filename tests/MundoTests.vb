@@ -123,7 +123,15 @@ Public Class MundoTests
             Disparar(Barra, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, 0))
         Next
         Assert.Equal(CStr(EgoAlter_to_Fx(0, 0)), M.txtFx1.Text)
-        Assert.NotEqual(Antes, Valores())
+        Dim Equidad() As Single = Valores()
+        Assert.NotEqual(Antes, Equidad)
+        ' A refused entry leaves that function in the box, and a click on the map rates with it.
+        M.txtFx1.Text = "abc"
+        M.txtFx1.Modified = True
+        Disparar(M.txtFx1, "OnLeave", EventArgs.Empty)
+        Assert.Equal(CStr(EgoAlter_to_Fx(0, 0)), M.txtFx1.Text)
+        Disparar(M.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(10, 10))
+        Assert.Equal(Equidad, Valores())
     End Sub
 
     <Fact>
